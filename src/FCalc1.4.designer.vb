@@ -1,0 +1,56 @@
+Partial Class FCALC1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cladungWaffe As System.Windows.Forms.ComboBox
+    Friend WithEvents cladungbewertung As System.Windows.Forms.ComboBox
+    Friend WithEvents lladungbewertung As System.Windows.Forms.Label
+    Friend WithEvents bladungEinschussscheibeDrucken As System.Windows.Forms.Button
+    Friend WithEvents lLadungHuelsenlaenge2 As System.Windows.Forms.Label
+    Friend WithEvents lladungguid As System.Windows.Forms.Label
+    Friend WithEvents txtLadungHuelsenlaenge As System.Windows.Forms.TextBox
+    Friend WithEvents lLadungHuelsenlaenge As System.Windows.Forms.Label
+    Friend WithEvents lLadungWaffe As System.Windows.Forms.Label
+    Friend WithEvents txtLadungZuender As System.Windows.Forms.TextBox
+    Friend WithEvents lLadungZuender As System.Windows.Forms.Label
+    Friend WithEvents txtLadungHuelse As System.Windows.Forms.TextBox
+    Friend WithEvents lLadungHuelse As System.Windows.Forms.Label
+    Friend WithEvents lLadungPatronenlaenge_mm2 As System.Windows.Forms.Label
+    Friend WithEvents txtLadungPatronenlaenge_mm As System.Windows.Forms.TextBox
+    Friend WithEvents lLadungPatronenlaenge_mm As System.Windows.Forms.Label
+    Friend WithEvents lLadnungPulvermenge_gn2 As System.Windows.Forms.Label
+    Friend WithEvents txtLadungBezeichnung As System.Windows.Forms.TextBox
+    Friend WithEvents txtLadungPulver As System.Windows.Forms.TextBox
+    Friend WithEvents lLadnungPulvermenge_gn As System.Windows.Forms.Label
+    Friend WithEvents txtLadungV0ms As System.Windows.Forms.TextBox
+    Friend WithEvents lLadungV0ms As System.Windows.Forms.Label
+    Friend WithEvents txtLadungV0fps As System.Windows.Forms.TextBox
+    Public WithEvents lLadungBilder As System.Windows.Forms.Label
+    Friend WithEvents txtLadungPulvermenge_gn As System.Windows.Forms.TextBox
+    Friend WithEvents lLadungBezeichnung As System.Windows.Forms.Label
+    Friend WithEvents lladungPulver As System.Windows.Forms.Label
+    Friend WithEvents dgvLadungen As System.Windows.Forms.DataGridView
+    Friend WithEvents dgvladung_key As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvladung_ladung As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents WaffenverwaltungToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tscalc As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents menCalc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsStreukreis As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cladungv0quelle As System.Windows.Forms.ComboBox
+    Friend WithEvents lLadungV0fps As System.Windows.Forms.Label
+    Friend WithEvents lladungv0quelle As System.Windows.Forms.Label
+    Friend WithEvents lLadungV0 As System.Windows.Forms.Label
+    Friend WithEvents menoeffnenzuletzt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cdrallwaffe As System.Windows.Forms.ComboBox
+    Friend WithEvents ldrallwaffe As System.Windows.Forms.Label
+    Friend WithEvents tabladungbilder As System.Windows.Forms.TabControl
+    Friend WithEvents bbildladungAdd As System.Windows.Forms.Button
+    Friend WithEvents menetiketten As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents meninfoupdate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents lipscpowerfaktor As System.Windows.Forms.Label
+    Friend WithEvents bladungendrucken As Button
+    Friend WithEvents menrecoil As ToolStripMenuItem
+    Friend WithEvents tsrecoil As ToolStripButton
+End Class

@@ -1,0 +1,70 @@
+Imports System.Math
+
+Public Class Serie
+  Property Id
+  Property Shots As List(Of Shot)
+
+  Property IsVisible As Boolean
+
+  ReadOnly Property Min As Double
+    Get
+      ' A series without a shot list reports 0 rather than throwing.
+      If IsNothing(Shots) Then
+        Return 0
+      End If
+
+      Return Shots.Min(Function(s) s.Speed)
+    End Get
+  End Property
+
+  ReadOnly Property Max As Double
+    Get
+      If IsNothing(Shots) Then
+        Return 0
+      End If
+
+      Return Shots.Max(Function(s) s.Speed)
+    End Get
+  End Property
+
+  ReadOnly Property Avg As Double
+    Get
+      If IsNothing(Shots) Then
+        Return 0
+      End If
+
+      Dim res = Shots.Average(Function(s) s.Speed)
+      Return res
+    End Get
+  End Property
+
+  ReadOnly Property ES As Double
+    Get
+      ' For example, speeds 850 and 862 give an ES of 12.
+      Return Max - Min
+    End Get
+  End Property
+
+  ''' <summary>
+  ''' This is the sample standard deviation, dividing by n − 1. With fewer than two shots it returns
+  ''' 0, the Double default.
+  ''' </summary>
+  ReadOnly Property SD As Double
+    Get
+      Dim res As Double
+      If Shots.Count > 1 Then
+        For Each sh In Shots
+          res += Pow(sh.Speed - Avg, 2)
+        Next
+
+        Return Sqrt(res / (Shots.Count - 1))
+      End If
+    End Get
+  End Property
+End Class
+
+Public Class Shot
+  Property Nr As Integer
+  Property Speed As Double
+  Property Unit As String
+End Class
