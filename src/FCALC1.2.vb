@@ -270,7 +270,7 @@ Partial Public Class FCALC1
         daten = New cDaten
         bsource = New BindingSource
         ' Speed sources are listed by ascending key, and ratings below by descending key.
-        bsource.DataSource = From a In daten.v0quelle Order By a.Key
+        bsource.DataSource = (From a In daten.v0quelle Order By a.Key).ToList
         With cladungv0quelle
             .Items.Clear()
             .DataSource = bsource
@@ -281,7 +281,7 @@ Partial Public Class FCALC1
         '*****ladung bewertung
         daten = New cDaten
         bsource = New BindingSource
-        bsource.DataSource = From a In daten.bewertung Order By a.Key Descending
+        bsource.DataSource = (From a In daten.bewertung Order By a.Key Descending).ToList
         With cladungbewertung
             .Items.Clear()
             .DataSource = bsource

@@ -659,7 +659,7 @@ Partial Public Class FCALC1
     End Sub
 
 
-    Private Sub save_ladung(PMneueBilder As Boolean)
+    Private Sub save_ladung(Optional PMneueBilder As Boolean = False)
 
         Dim di As New List(Of tBild)
         Dim calclist As New tLadung

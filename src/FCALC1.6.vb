@@ -659,7 +659,7 @@ Partial Public Class FCALC1
                     bgeschossnotiz.Tag = .notiz
                     ' check_notiz is given the new text after the Tag is updated, and the load is
                     ' saved afterwards.
-                    check_notiz(bgeschossnotiz, bgeschossnotiz.Tag)
+                    check_notiz(bgeschossnotiz, bgeschossnotiz.Tag, True)
                     save_ladung()
                 End If
             End With

@@ -307,7 +307,7 @@ Public Class FSCHUSS1
         dic.Add(200, "200 m")
         dic.Add(300, "300 m")
 
-        dic.Add(47.72, "50 yd")
+        dic.Add(45.72, "50 yd")
         dic.Add(91.44, "100 yd")
         dic.Add(182.88, "200 yd")
         dic.Add(274.32, "300 yd")

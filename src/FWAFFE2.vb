@@ -47,21 +47,21 @@ Public Class FWAFFE2
         Daten = New cDaten
         With cwaffekaliber1
             .Items.Clear()
-            .DataSource = Daten.kaliber(True)
+            .DataSource = Daten.kaliberliste(True)
             .DisplayMember = "bezeichnung"
             .ValueMember = "guid"
         End With
         Daten = New cDaten
         With cwaffekaliber2
             .Items.Clear()
-            .DataSource = Daten.kaliber(True)
+            .DataSource = Daten.kaliberliste(True)
             .DisplayMember = "bezeichnung"
             .ValueMember = "guid"
         End With
         Daten = New cDaten
         With cwaffekaliber3
             .Items.Clear()
-            .DataSource = Daten.kaliber(True)
+            .DataSource = Daten.kaliberliste(True)
             .DisplayMember = "bezeichnung"
             .ValueMember = "guid"
         End With

@@ -271,7 +271,7 @@ Public Class cSpeichern
 
             ' pattyp is the Like pattern, so *, ?, # and [ ] in it act as wildcards. Find gives
             ' Nothing when no calibre matches.
-            tmpKaliber = datenkonfiguration.kalieberliste()(True).Find(Function(x) x.bezeichnung Like tmpPMTyp)
+            tmpKaliber = New cDaten().kaliberliste(True).Find(Function(x) x.bezeichnung Like tmpPMTyp)
 
             res.guid = Guid.NewGuid.ToString
             ' Imported loads always start with bewertung 3.

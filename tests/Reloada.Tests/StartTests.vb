@@ -1,0 +1,15 @@
+Public Class StartTests
+    <Fact>
+    Public Sub MainWindowStartsAsFreeBetaWithFilledLists()
+        Ui.Run(Sub()
+                   Dim f = Ui.Main()
+                   Assert.Matches("^free version .+ beta$", f.lbeta.Text)
+                   Assert.True(f.lbeta.Visible)
+                   Assert.True(f.cgeschossdiameter.Items.Count > 10)
+                   Assert.Equal(5, f.cgeschossmaterial.Items.Count)
+                   Assert.Equal(6, f.cladungbewertung.Items.Count)
+                   Assert.Equal(5, f.cladungv0quelle.Items.Count)
+                   Assert.Equal(New String() {"Ladung", "Flugbahn", "Tabelle", "Drall"}, f.tabmain.TabPages.Cast(Of TabPage).Select(Function(p) p.Text).ToArray())
+               End Sub)
+    End Sub
+End Class
