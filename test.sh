@@ -5,7 +5,7 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 if [ -z "${DISPLAY:-}" ]; then exec xvfb-run -a -s "-screen 0 1400x1000x24" bash "$0" "$@"; fi
-dotnet build tests/Reloada.Tests/Reloada.Tests.vbproj -nologo -v quiet
+dotnet build tests/Reloada.Tests/Reloada.Tests.vbproj -nologo -v quiet -clp:ErrorsOnly
 packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
 export LANG=de_DE.UTF-8 MONO_IOMAP=all XDG_CONFIG_HOME
 XDG_CONFIG_HOME=$(mktemp -d)

@@ -5,6 +5,7 @@ Public Class StartTests
                    Dim f = Ui.Main()
                    Assert.Matches("^free version .+ beta$", f.lbeta.Text)
                    Assert.True(f.lbeta.Visible)
+                   Assert.Equal("200", f.txtfleckschuss.Text)
                    Assert.True(f.cgeschossdiameter.Items.Count > 10)
                    Assert.Equal(5, f.cgeschossmaterial.Items.Count)
                    Assert.Equal(6, f.cladungbewertung.Items.Count)
