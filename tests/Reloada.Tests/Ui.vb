@@ -26,31 +26,44 @@ Public Module Ui
             End If
         End SyncLock
         Dim failure As Exception = Nothing
-        Using done As New ManualResetEventSlim
-            _queue.Add(Sub()
-                           _dialogFailure = Nothing
-                           Try
-                               work()
-                           Catch ex As Exception
-                               failure = ex
-                           End Try
-                           If failure Is Nothing Then failure = _dialogFailure
-                           done.Set()
-                       End Sub)
-            done.Wait()
-        End Using
+        Dim done As New ManualResetEventSlim
+        _queue.Add(Sub()
+                       _dialogFailure = Nothing
+                       Try
+                           work()
+                       Catch ex As Exception
+                           failure = ex
+                       End Try
+                       If failure Is Nothing Then failure = _dialogFailure
+                       done.Set()
+                   End Sub)
+        If Not done.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("The UI thread is stuck, most likely in a dialog that nothing answered.")
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
-    ''' <summary>The main window, created and loaded once as the program starts it.</summary>
+    ''' <summary>The main window, created and loaded as the program starts it, with no file named on the command line.</summary>
     Public Function Main() As FCALC1
         Dim f = Global.Reloada.My.MyProject.Forms.FCALC1
         If Not f.Visible Then
+            CommandLine()
             f.Show()
             Application.DoEvents()
         End If
         Return f
     End Function
+
+    ''' <summary>Sets the command line that My.Application hands the program, as its Run does.</summary>
+    Public Sub CommandLine(ParamArray args As String())
+        Dim app = Global.Reloada.My.MyProject.Application
+        app.GetType().GetProperty("InternalCommandLine", BindingFlags.Instance Or BindingFlags.NonPublic).
+            SetValue(app, New ObjectModel.ReadOnlyCollection(Of String)(args))
+    End Sub
+
+    ''' <summary>Raises the event of control as a user's action does, through its protected On method.</summary>
+    Public Sub Raise(control As Control, eventName As String)
+        control.GetType().GetMethod("On" & eventName, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(EventArgs)}, Nothing).
+            Invoke(control, {EventArgs.Empty})
+    End Sub
 
     ''' <summary>
     ''' Acts on the next shown form of type T (that also fits match) while the program waits in its
@@ -89,6 +102,39 @@ Public Module Ui
                               CType(Field(dialog, "fileNameComboBox"), ComboBox).Text = path
                               CType(Field(dialog, "openSaveButton"), Button).PerformClick()
                           End Sub, Function(f) TypeOf Field(f, "owner") Is FileDialog)
+    End Sub
+
+    ''' <summary>Chooses the folder in the next folder dialog and accepts it.</summary>
+    Public Sub OnFolderDialog(path As String)
+        OnDialog(Of Form)(Sub(f)
+                              Dim dialog = CType(Field(f, "owner"), FolderBrowserDialog)
+                              dialog.SelectedPath = path
+                              CType(Field(dialog, "okButton"), Button).PerformClick()
+                          End Sub, Function(f) TypeOf Field(f, "owner") Is FolderBrowserDialog)
+    End Sub
+
+    ''' <summary>
+    ''' Runs print, which opens a print preview of document, lets the preview draw its pages and
+    ''' closes it. Returns the number of pages drawn.
+    ''' </summary>
+    Public Function PreviewPages(document As Printing.PrintDocument, print As Action) As Integer
+        Dim pages = 0
+        Dim count As Printing.PrintPageEventHandler = Sub() pages += 1
+        AddHandler document.PrintPage, count
+        OnDialog(Of PrintPreviewDialog)(Sub(d)
+                                            d.PrintPreviewControl.Refresh()
+                                            d.Close()
+                                        End Sub)
+        print()
+        RemoveHandler document.PrintPage, count
+        Return pages
+    End Function
+
+    ''' <summary>Moves the pointer over control at p and raises its mouse event of kind (Down, Move or Up) there.</summary>
+    Public Sub Mouse(control As Control, kind As String, p As Point)
+        Cursor.Position = control.PointToScreen(p)
+        control.GetType().GetMethod("OnMouse" & kind, BindingFlags.Instance Or BindingFlags.NonPublic).
+            Invoke(control, {New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0)})
     End Sub
 
     ''' <summary>Answers the next message box and hands its text to seen.</summary>

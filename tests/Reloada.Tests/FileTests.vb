@@ -1,0 +1,96 @@
+Imports System.IO
+
+Public Class FileTests
+    ''' <summary>A path for a new .tlm file in the data path.</summary>
+    Friend Shared Function DataFile() As String
+        Return Path.Combine(Mykonfiguration.datenpfad.Replace("\", "/"), Guid.NewGuid().ToString("N") & ".tlm")
+    End Function
+
+    <Fact>
+    Public Sub NewSaveAsAndOpenBringTheSameBulletAndLoadsBack()
+        Ui.Run(Sub()
+                   Dim f = TrajectoryTests.WithBulletAndLoad()
+                   Dim file = DataFile()
+                   f.txtGeschossHersteller.Text = "Sierra"
+                   f.txtGeschossTyp.Text = "GameKing"
+                   f.txtLadungPulver.Text = "N140"
+                   Ui.Raise(f.txtLadungPulver, "LostFocus")
+                   f.bladungadd.PerformClick()
+                   f.txtLadungPulver.Text = "N150"
+                   f.txtLadungV0ms.Text = "870"
+                   Ui.Raise(f.txtLadungPulver, "LostFocus")
+                   Ui.OnFileDialog(file)
+                   f.tsSpeichernUnter.PerformClick()
+                   Assert.Equal(Path.GetFileName(file), f.tsDateiname.Text)
+
+                   f.tsneu.PerformClick()
+                   Assert.Equal("", f.txtGeschossHersteller.Text)
+                   Assert.Equal(0, f.dgvLadungen.Rows.Count)
+                   Assert.Equal("", f.tsDateiname.Text)
+
+                   Ui.OnFileDialog(file)
+                   f.tsoeffnen.PerformClick()
+                   Assert.Equal("Sierra", f.txtGeschossHersteller.Text)
+                   Assert.Equal("GameKing", f.txtGeschossTyp.Text)
+                   Assert.Equal(0.308, f.cgeschossdiameter.SelectedValue)
+                   Assert.Equal("0,4", f.txtGeschossBC.Text)
+                   Assert.Equal("150", f.txtgeschossgewicht_gn.Text)
+                   Assert.Equal({"N140", "N150"}, f.dgvLadungen.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("dgvladung_ladung").Value)).ToArray())
+                   f.dgvLadungen.CurrentCell = f.dgvLadungen.Rows(1).Cells("dgvladung_ladung")
+                   Assert.Equal("870", f.txtLadungV0ms.Text)
+
+                   ' Save writes to the opened file again.
+                   f.txtGeschossZusatz.Text = "HP"
+                   f.tsSpeichern.PerformClick()
+                   f.tsneu.PerformClick()
+                   Ui.OnFileDialog(file)
+                   f.menoeffnen.PerformClick()
+                   Assert.Equal("HP", f.txtGeschossZusatz.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OtherFilesOfTheDataPathAreListedAndOpen()
+        Ui.Run(Sub()
+                   Dim f = TrajectoryTests.WithBulletAndLoad()
+                   Dim file = DataFile()
+                   f.txtGeschossHersteller.Text = "Lapua"
+                   Ui.OnFileDialog(file)
+                   f.tsSpeichernUnter.PerformClick()
+                   Dim listed = Function() f.menoeffnenzuletzt.DropDownItems.Cast(Of ToolStripItem).Where(Function(i) i.Text.Replace("\", "/").EndsWith(Path.GetFileName(file))).ToList()
+                   Assert.Empty(listed())
+
+                   f.tsneu.PerformClick()
+                   Assert.True(f.menoeffnenzuletzt.Available)
+                   Dim item = Assert.Single(listed())
+                   item.PerformClick()
+                   Assert.Equal("Lapua", f.txtGeschossHersteller.Text)
+                   Assert.Equal(Path.GetFileName(file), f.tsDateiname.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FileNamedOnTheCommandLineOpensAtStart()
+        Ui.Run(Sub()
+                   Dim f = TrajectoryTests.WithBulletAndLoad()
+                   Dim file = DataFile()
+                   f.txtGeschossHersteller.Text = "Norma"
+                   Ui.OnFileDialog(file)
+                   f.tsSpeichernUnter.PerformClick()
+                   Ui.CommandLine(file)
+                   Try
+                       Using second As New FCALC1
+                           second.Show()
+                           Assert.Equal(Path.GetFileName(file), second.tsDateiname.Text)
+                           Assert.Equal("Norma", second.txtGeschossHersteller.Text)
+                           Assert.Equal(1, second.dgvLadungen.Rows.Count)
+                           ' Mono raises SelectionChanged while it disposes a grid with rows, which
+                           ' the program does not expect; a new file empties the grid first.
+                           second.tsneu.PerformClick()
+                       End Using
+                   Finally
+                       Ui.CommandLine()
+                   End Try
+               End Sub)
+    End Sub
+End Class
