@@ -529,8 +529,8 @@ Public Class FWAFFE2
         dtop += (dZeile_Hoehe + dZeile_Hoehe)
 
         dAusgabe = mTexte.Mytexte.kategorie & " " & cwaffekategorie.Text
-        ' Entries whose guid is "0" are left off the sheet.
-        If Not cwaffeart.SelectedValue.ToString = "0" Then
+        ' Entries whose guid is "0", or with nothing chosen, are left off the sheet.
+        If Not If(cwaffeart.SelectedValue, "0").ToString = "0" Then
             dAusgabe &= " - " & cwaffeart.Text
         End If
         G.DrawString(dAusgabe, FontTextBold, Brushes.Black, dleft1, dtop)
@@ -561,17 +561,17 @@ Public Class FWAFFE2
                 End If
             End If
         End If
-        If Not cwaffekaliber1.SelectedValue.ToString = "0" Then
+        If Not If(cwaffekaliber1.SelectedValue, "0").ToString = "0" Then
             G.DrawString(mTexte.Mytexte.kaliber, FontTextBold, Brushes.Black, dleft1, dtop)
             G.DrawString(cwaffekaliber1.Text, FontGroup, Brushes.Black, dleft1_1, dtop)
             dtop += dZeile_Hoehe
         End If
-        If Not cwaffekaliber2.SelectedValue.ToString = "0" Then
+        If Not If(cwaffekaliber2.SelectedValue, "0").ToString = "0" Then
             G.DrawString(mTexte.Mytexte.kaliber, FontTextBold, Brushes.Black, dleft1, dtop)
             G.DrawString(cwaffekaliber2.Text, FontGroup, Brushes.Black, dleft1_1, dtop)
             dtop += dZeile_Hoehe
         End If
-        If Not cwaffekaliber3.SelectedValue.ToString = "0" Then
+        If Not If(cwaffekaliber3.SelectedValue, "0").ToString = "0" Then
             G.DrawString(mTexte.Mytexte.kaliber, FontTextBold, Brushes.Black, dleft1, dtop)
             G.DrawString(cwaffekaliber3.Text, FontGroup, Brushes.Black, dleft1_1, dtop)
             dtop += dZeile_Hoehe

@@ -5,6 +5,7 @@ Public Class TrajectoryTests
     ''' <summary>A new file with a .308 bullet of 150 gn, BC 0,4, one load at 850 m/s, sight 5 cm above the bore.</summary>
     Friend Shared Function WithBulletAndLoad() As FCALC1
         Dim f = Ui.Main()
+        f.tabmain.SelectedIndex = 0
         f.tsneu.PerformClick()
         f.cgeschossdiameter.SelectedValue = 0.308
         f.txtgeschossgewicht_gn.Text = "150"

@@ -11,6 +11,7 @@ Public Module Ui
     Private ReadOnly _queue As New BlockingCollection(Of Action)
     Private _thread As Thread
     Private _dialogFailure As Exception
+    Private ReadOnly _waiting As New List(Of Windows.Forms.Timer)
 
     Public Sub Run(work As Action)
         SyncLock _queue
@@ -34,10 +35,19 @@ Public Module Ui
                        Catch ex As Exception
                            failure = ex
                        End Try
-                       If failure Is Nothing Then failure = _dialogFailure
+                       ' A dialog's failure comes first; what failed after it mostly follows from it.
+                       failure = If(_dialogFailure, failure)
+                       ' A dialog that never came must not catch one of the next test.
+                       For Each timer In _waiting
+                           timer.Dispose()
+                       Next
+                       _waiting.Clear()
                        done.Set()
                    End Sub)
-        If Not done.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("The UI thread is stuck, most likely in a dialog that nothing answered.")
+        If Not done.Wait(TimeSpan.FromMinutes(2)) Then
+            Throw New TimeoutException("The UI thread is stuck in a dialog that nothing answered; open: " &
+                                       String.Join(", ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name & If(f.Visible, " (shown)", ""))))
+        End If
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
@@ -69,8 +79,9 @@ Public Module Ui
     ''' Acts on the next shown form of type T (that also fits match) while the program waits in its
     ''' ShowDialog. A failure closes the form and is rethrown by Run.
     ''' </summary>
-    Public Sub OnDialog(Of T As Form)(act As Action(Of T), Optional match As Func(Of T, Boolean) = Nothing)
+    Public Function OnDialog(Of T As Form)(act As Action(Of T), Optional match As Func(Of T, Boolean) = Nothing) As Windows.Forms.Timer
         Dim timer As New Windows.Forms.Timer With {.Interval = 50}
+        _waiting.Add(timer)
         AddHandler timer.Tick, Sub()
                                    Dim f = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible AndAlso (match Is Nothing OrElse match(x)))
                                    If f Is Nothing Then Return
@@ -79,12 +90,13 @@ Public Module Ui
                                    Try
                                        act(f)
                                    Catch ex As Exception
-                                       _dialogFailure = ex
+                                       If _dialogFailure Is Nothing Then _dialogFailure = ex
                                        f.Close()
                                    End Try
                                End Sub
         timer.Start()
-    End Sub
+        Return timer
+    End Function
 
     ''' <summary>Reads a field of Mono's Windows Forms classes, which keep the dialog parts private.</summary>
     Private Function Field(target As Object, name As String) As Object
@@ -120,13 +132,18 @@ Public Module Ui
     Public Function PreviewPages(document As Printing.PrintDocument, print As Action) As Integer
         Dim pages = 0
         Dim count As Printing.PrintPageEventHandler = Sub() pages += 1
+        Dim failure As String = Nothing
         AddHandler document.PrintPage, count
+        ' The preview reports a failure of the page drawing in a message box.
+        Dim reported = OnMessageBox(DialogResult.OK, Sub(text) failure = text)
         OnDialog(Of PrintPreviewDialog)(Sub(d)
                                             d.PrintPreviewControl.Refresh()
                                             d.Close()
                                         End Sub)
         print()
+        reported.Dispose()
         RemoveHandler document.PrintPage, count
+        If failure IsNot Nothing Then Throw New InvalidOperationException("The print preview failed: " & failure)
         Return pages
     End Function
 
@@ -138,10 +155,10 @@ Public Module Ui
     End Sub
 
     ''' <summary>Answers the next message box and hands its text to seen.</summary>
-    Public Sub OnMessageBox(answer As DialogResult, seen As Action(Of String))
-        OnDialog(Of Form)(Sub(f)
+    Public Function OnMessageBox(answer As DialogResult, seen As Action(Of String)) As Windows.Forms.Timer
+        Return OnDialog(Of Form)(Sub(f)
                               seen(CStr(Field(f, "msgbox_text")))
                               f.DialogResult = answer
                           End Sub, Function(f) f.GetType().Name = "MessageBoxForm")
-    End Sub
+    End Function
 End Module
