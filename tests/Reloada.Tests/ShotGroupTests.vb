@@ -68,4 +68,38 @@ Public Class ShotGroupTests
             Assert.Equal(ImageFormat.Png.Guid, img.RawFormat.Guid)
         End Using
     End Sub
+    <Fact>
+    Public Sub SecondGroupIsMeasuredOnItsOwnAndLabelsCanBeHidden()
+        Dim picture = TargetPicture()
+        Ui.Run(Sub()
+                   Dim f = Ui.Main()
+                   Ui.OnDialog(Of FSCHUSS1)(Sub(s)
+                                                Ui.OnFileDialog(picture)
+                                                s.tsladen.PerformClick()
+                                                Ui.Mouse(s.pbschussbild, "Up", New Point(10, 10))
+                                                Measure(s)
+                                                s.tcschussgruppe.SelectedIndex = s.tcschussgruppe.TabPages.Count - 1
+                                                Ui.Raise(s.tcschussgruppe, "Click")
+                                                Assert.Equal(3, s.tcschussgruppe.TabPages.Count)
+                                                For Each hit In {New Point(100, 100), New Point(140, 100)}
+                                                    Ui.Mouse(s.pbschussbild, "Up", hit)
+                                                Next
+                                                Assert.Equal(Mytexte.breite_gruppe & "=20,0 mm", Values(s)(0))
+                                                Assert.Equal(Mytexte.hoehe_gruppe & "=0,0 mm", Values(s)(1))
+                                                ' Removing the group's hits removes the group.
+                                                s.tsreset.PerformClick()
+                                                Assert.Empty(s.dgvWerte.Rows.Cast(Of DataGridViewRow).Where(Function(r) CStr(r.Cells("dgvWerte_key").Value) = Mytexte.breite_gruppe))
+
+                                                Ui.OnDialog(Of FSCHUSS2)(Sub(o)
+                                                                             o.clabelsausblenden.Checked = True
+                                                                             o.bschliessen.PerformClick()
+                                                                         End Sub)
+                                                s.tsOptionen.PerformClick()
+                                                Assert.True(Mykonfiguration.schussbild.labelsAusblenden)
+                                                Mykonfiguration.schussbild.labelsAusblenden = False
+                                                s.bcancel.PerformClick()
+                                            End Sub)
+                   f.tsStreukreis.PerformClick()
+               End Sub)
+    End Sub
 End Class

@@ -55,4 +55,35 @@ Public Class TrajectoryTests
             Assert.True(img.Width > 100)
         End Using
     End Sub
+    <Fact>
+    Public Sub SecondLoadIsComparedAndAngleShotIsMarked()
+        Ui.Run(Sub()
+                   Dim f = WithBulletAndLoad()
+                   f.txtLadungPulver.Text = "N140"
+                   Ui.Raise(f.txtLadungV0ms, "LostFocus")
+                   f.bladungadd.PerformClick()
+                   f.txtLadungPulver.Text = "N150"
+                   f.txtLadungV0ms.Text = "900"
+                   Ui.Raise(f.txtLadungV0ms, "LostFocus")
+                   f.tabmain.SelectedIndex = 1
+                   f.cvergleich.Checked = True
+                   f.cbovergleich.DroppedDown = False
+                   Assert.Equal(1, f.chtFlugbahn.Series.Count)
+                   f.cbovergleich.SelectedIndex = 1
+                   Assert.Equal({"1: N150", "2: N140"}, f.chtFlugbahn.Series.Select(Function(x) x.Name).ToArray())
+                   Dim path = New cBal().erm_flugbahn(850, 0.4, 5, 200, 300, f.txtgeschossgewicht_g.Text)
+                   Assert.Equal(path(250).pfad, f.chtFlugbahn.Series(1).Points(250).YValues(0), 6)
+                   Assert.True(f.dgvFlugbahn.Columns(2).Visible)
+                   f.cvergleich.Checked = False
+                   Assert.Equal(1, f.chtFlugbahn.Series.Count)
+
+                   ' 277 m measured at 35° is a horizontal 227 m.
+                   f.cwinkel.Checked = True
+                   Assert.Equal("227", f.txtWinkelSchuss.Text)
+                   f.tabmain.SelectedIndex = 2
+                   Ui.Raise(f.tabmain, "Click")
+                   Assert.Contains(f.dgvFlugbahnTabelle.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells("tab_entfernung").Value) = "35° " & Mytexte.winkel & "  227 m")
+                   f.cwinkel.Checked = False
+               End Sub)
+    End Sub
 End Class

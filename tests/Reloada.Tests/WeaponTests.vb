@@ -52,6 +52,14 @@ Public Class WeaponTests
                    Ui.Raise(f.cdrallwaffe, "SelectionChangeCommitted")
                    Assert.Equal("11", f.txtDrallLaengezoll.Text)
 
+                   ' The load keeps the weapon chosen for it.
+                   f.cladungWaffe.SelectedIndex = 0
+                   Ui.Raise(f.cladungWaffe, "SelectionChangeCommitted")
+                   f.bladungadd.PerformClick()
+                   Assert.Equal("", f.cladungWaffe.Text)
+                   f.dgvLadungen.CurrentCell = f.dgvLadungen.Rows(0).Cells("dgvladung_ladung")
+                   Assert.Equal("Sauer 303", f.cladungWaffe.Text)
+
                    ' Mono raises SelectionChanged while it disposes a grid with rows, which the
                    ' program does not expect; a new file empties the grid first.
                    f.tsneu.PerformClick()
