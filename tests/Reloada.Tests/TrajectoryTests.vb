@@ -86,4 +86,38 @@ Public Class TrajectoryTests
                    f.cwinkel.Checked = False
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub LoadOfAnotherFileIsCompared()
+        Ui.Run(Sub()
+                   Dim f = WithBulletAndLoad()
+                   f.txtGeschossHersteller.Text = "Other"
+                   Ui.Raise(f.txtLadungV0ms, "LostFocus")
+                   Dim file = FileTests.DataFile()
+                   Ui.OnFileDialog(file)
+                   f.tsSpeichernUnter.PerformClick()
+                   f.tsneu.PerformClick()
+                   f.cgeschossdiameter.SelectedValue = 0.308
+                   f.txtgeschossgewicht_gn.Text = "180"
+                   f.txtGeschossBC.Text = "0,5"
+                   f.bladungadd.PerformClick()
+                   f.txtLadungV0ms.Text = "800"
+                   f.tabmain.SelectedIndex = 1
+                   f.cvergleich.Checked = True
+                   f.cbovergleich.DroppedDown = False
+                   Ui.OnFileDialog(file)
+                   f.cbovergleich.SelectedIndex = f.cbovergleich.FindStringExact(Mytexte.anderes_geschoss_vergleichen)
+                   f.cbovergleich.DroppedDown = False
+                   f.cbovergleich.SelectedIndex = 1
+                   Assert.Equal(2, f.chtFlugbahn.Series.Count)
+                   Dim path = New cBal().erm_flugbahn(850, 0.4, 5, 200, 300, 9.72)
+                   Assert.Equal(path(250).pfad, f.chtFlugbahn.Series(1).Points(250).YValues(0), 6)
+                   Assert.StartsWith("2: Other ", f.chtFlugbahn.Series(1).Name)
+                   ' Back to the loads of the current bullet.
+                   f.cbovergleich.SelectedIndex = f.cbovergleich.FindStringExact(Mytexte.aktuelles_geschoss_wieder_vergleichen)
+                   f.cbovergleich.DroppedDown = False
+                   Assert.Equal(-1, f.cbovergleich.FindStringExact(Mytexte.aktuelles_geschoss_wieder_vergleichen))
+                   f.cvergleich.Checked = False
+               End Sub)
+    End Sub
 End Class
