@@ -1,16 +1,18 @@
 Imports System.IO
 
 Public Class FileTests
-    ''' <summary>A path for a new .tlm file in the data path.</summary>
-    Friend Shared Function DataFile() As String
-        Return Path.Combine(Mykonfiguration.datenpfad.Replace("\", "/"), Guid.NewGuid().ToString("N") & ".tlm")
+    ''' <summary>Saves the shown bullet through Save As as a new .tlm file in the data path, and returns its path.</summary>
+    Friend Shared Function SaveAsNewDataFile(f As FCALC1) As String
+        Dim file = Path.Combine(Mykonfiguration.datenpfad.Replace("\", "/"), Guid.NewGuid().ToString("N") & ".tlm")
+        Ui.OnFileDialog(file)
+        f.tsSpeichernUnter.PerformClick()
+        Return file
     End Function
 
     <Fact>
     Public Sub NewSaveAsAndOpenBringTheSameBulletAndLoadsBack()
         Ui.Run(Sub()
                    Dim f = TrajectoryTests.WithBulletAndLoad()
-                   Dim file = DataFile()
                    f.txtGeschossHersteller.Text = "Sierra"
                    f.txtGeschossTyp.Text = "GameKing"
                    f.txtLadungPulver.Text = "N140"
@@ -19,8 +21,7 @@ Public Class FileTests
                    f.txtLadungPulver.Text = "N150"
                    f.txtLadungV0ms.Text = "870"
                    Ui.Raise(f.txtLadungPulver, "LostFocus")
-                   Ui.OnFileDialog(file)
-                   f.tsSpeichernUnter.PerformClick()
+                   Dim file = SaveAsNewDataFile(f)
                    Assert.Equal(Path.GetFileName(file), f.tsDateiname.Text)
 
                    f.tsneu.PerformClick()
@@ -53,10 +54,8 @@ Public Class FileTests
     Public Sub OtherFilesOfTheDataPathAreListedAndOpen()
         Ui.Run(Sub()
                    Dim f = TrajectoryTests.WithBulletAndLoad()
-                   Dim file = DataFile()
                    f.txtGeschossHersteller.Text = "Lapua"
-                   Ui.OnFileDialog(file)
-                   f.tsSpeichernUnter.PerformClick()
+                   Dim file = SaveAsNewDataFile(f)
                    Dim listed = Function() f.menoeffnenzuletzt.DropDownItems.Cast(Of ToolStripItem).Where(Function(i) i.Text.Replace("\", "/").EndsWith(Path.GetFileName(file))).ToList()
                    Assert.Empty(listed())
 
@@ -73,10 +72,8 @@ Public Class FileTests
     Public Sub FileNamedOnTheCommandLineOpensAtStart()
         Ui.Run(Sub()
                    Dim f = TrajectoryTests.WithBulletAndLoad()
-                   Dim file = DataFile()
                    f.txtGeschossHersteller.Text = "Norma"
-                   Ui.OnFileDialog(file)
-                   f.tsSpeichernUnter.PerformClick()
+                   Dim file = SaveAsNewDataFile(f)
                    Ui.CommandLine(file)
                    Try
                        Using second As New FCALC1

@@ -6,15 +6,13 @@ Public Class OverviewTests
         Dim powder = "P" & Guid.NewGuid().ToString("N").Substring(0, 8)
         Ui.Run(Sub()
                    Dim f = TrajectoryTests.WithBulletAndLoad()
-                   Dim file = FileTests.DataFile()
                    f.txtGeschossHersteller.Text = "Hornady"
                    f.txtLadungPulver.Text = powder
                    Ui.Raise(f.txtLadungPulver, "LostFocus")
                    f.bladungadd.PerformClick()
                    f.txtLadungPulver.Text = "Anderes"
                    Ui.Raise(f.txtLadungPulver, "LostFocus")
-                   Ui.OnFileDialog(file)
-                   f.tsSpeichernUnter.PerformClick()
+                   Dim file = FileTests.SaveAsNewDataFile(f)
                    f.tsneu.PerformClick()
 
                    Ui.OnDialog(Of FSUCHE1)(Sub(s)

@@ -93,9 +93,7 @@ Public Class TrajectoryTests
                    Dim f = WithBulletAndLoad()
                    f.txtGeschossHersteller.Text = "Other"
                    Ui.Raise(f.txtLadungV0ms, "LostFocus")
-                   Dim file = FileTests.DataFile()
-                   Ui.OnFileDialog(file)
-                   f.tsSpeichernUnter.PerformClick()
+                   Dim file = FileTests.SaveAsNewDataFile(f)
                    f.tsneu.PerformClick()
                    f.cgeschossdiameter.SelectedValue = 0.308
                    f.txtgeschossgewicht_gn.Text = "180"
