@@ -32,6 +32,7 @@ Partial Class FCALC1
             For Each ladung In _ladungen.OrderBy(Function(m) m.bezeichnung).ThenBy(Function(m) m.pulver).ThenBy(Function(m) m.pulvermenge_gn)
                 row = New DataGridViewRow
                 row = Me.dgvLadungen.Rows(Me.dgvLadungen.Rows.Add)
+                row.DefaultCellStyle = New DataGridViewCellStyle(row.DefaultCellStyle)
                 row.Cells.Item("dgvladung_key").Value = ladung.guid
                 ' Naming rule: an unnamed load with no powder and zero charge is shown as "Neue
                 ' Ladung" but not stored. Otherwise the derived name (powder, or powder plus

@@ -46,6 +46,7 @@ Public Class FLADELEITER1
         lladungbisgn.Text = mTexte.Mytexte.grain
         lsteigerung.Text = mTexte.Mytexte.steigerung
         lsteigerunggn.Text = mTexte.Mytexte.grain
+        txtladungvon.Text = ladungvon
     End Sub
 
     Private Sub txtladungvon_TextChanged(sender As Object, e As EventArgs) Handles txtladungvon.TextChanged

@@ -1071,6 +1071,7 @@ Public Class FSCHUSS1
                         fschussbild.AutoScroll = True
                         fschussbild.AutoScrollPosition = New Point((pbschussbild.Width - fschussbild.Width) / 2, (pbschussbild.Height - fschussbild.Height) / 2)
                         img.Dispose()
+                        fill_schussgruppen()
 
                     Catch ex As Exception
 

@@ -196,10 +196,12 @@ Public Class FSUCHE1
                 If File.Exists(datei) Then
                     FCALC1.laden(False, datei)
                     ' Clears the selection first, so only the row whose key matches the chosen
-                    ' load ends up selected.
+                    ' load ends up selected. That row becomes the current row, which the
+                    ' selection handler loads.
                     FCALC1.dgvLadungen.ClearSelection()
                     For Each row As DataGridViewRow In FCALC1.dgvLadungen.Rows
                         If row.Cells("dgvladung_key").Value = guid Then
+                            FCALC1.dgvLadungen.CurrentCell = row.Cells("dgvladung_ladung")
                             row.Selected = True
                         End If
                     Next

@@ -3,7 +3,8 @@
 ' no package served here provides it, so this plain replacement holds only the members that
 ' Reloada's code uses. It keeps chart areas with their axes and strip lines, legends and series
 ' with their points, and draws a frame for the axes and each series' points joined by lines,
-' scaled to the data. Legend layout, labels and styles are kept but not drawn.
+' scaled to the data, redrawn whenever series or points are added or cleared. Legend layout,
+' labels and styles are kept but not drawn.
 Imports System.Collections.Generic
 Imports System.ComponentModel
 Imports System.Drawing
@@ -49,10 +50,11 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         Public ReadOnly Property ChartAreas As New List(Of ChartArea)
         Public ReadOnly Property Legends As New List(Of Legend)
-        Public ReadOnly Property Series As New SeriesCollection
+        Public ReadOnly Property Series As SeriesCollection
         Public ReadOnly Property Printing As PrintingManager
 
         Public Sub New()
+            Series = New SeriesCollection(Me)
             Printing = New PrintingManager(Me)
             SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw, True)
         End Sub
@@ -195,11 +197,28 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     Public Class SeriesCollection
         Inherits List(Of Series)
 
+        Private ReadOnly _chart As Chart
+
+        Friend Sub New(chart As Chart)
+            _chart = chart
+        End Sub
+
         Public Overloads Function Add(name As String) As Series
             Dim s As New Series With {.Name = name}
             Add(s)
             Return s
         End Function
+
+        Public Overloads Sub Add(item As Series)
+            item.Points.Chart = _chart
+            MyBase.Add(item)
+            _chart.Invalidate()
+        End Sub
+
+        Public Overloads Sub Clear()
+            MyBase.Clear()
+            _chart.Invalidate()
+        End Sub
     End Class
 
     Public Class Series
@@ -217,8 +236,17 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     Public Class DataPointCollection
         Inherits List(Of DataPoint)
 
+        ''' <summary>The chart that shows these points, set when their series is added to it.</summary>
+        Friend Property Chart As Chart
+
         Public Sub AddXY(xValue As Double, yValue As Double)
             Add(New DataPoint With {.XValue = xValue, .YValues = {yValue}})
+            Chart?.Invalidate()
+        End Sub
+
+        Public Overloads Sub Clear()
+            MyBase.Clear()
+            Chart?.Invalidate()
         End Sub
     End Class
 

@@ -41,6 +41,7 @@ Public Class LoadTests
                    Choose(f, 1)
                    Assert.True(f.cladungFavorit.Checked)
                    Assert.Equal(Color.DarkOrange, f.dgvLadungen.Rows(1).DefaultCellStyle.ForeColor)
+                   Assert.Equal(Color.Black, f.dgvLadungen.Rows(0).DefaultCellStyle.ForeColor)
                    Assert.Equal(5.0, f.cladungbewertung.SelectedValue)
                    Assert.Equal(1, f.cladungv0quelle.SelectedValue)
 
@@ -59,9 +60,11 @@ Public Class LoadTests
                    Dim f = TrajectoryTests.WithBulletAndLoad()
                    f.txtLadungPulver.Text = "N140"
                    Ui.Raise(f.txtLadungPulver, "LostFocus")
+                   f.txtLadungPulvermenge_gn.Text = "44,5"
+                   Ui.Raise(f.txtLadungPulvermenge_gn, "LostFocus")
                    Ui.OnDialog(Of FLADELEITER1)(Sub(l)
-                                                    ' A start charge above the end charge keeps the dialog open.
-                                                    l.txtladungvon.Text = "41"
+                                                    ' The dialog starts from the load's charge; an end charge below it keeps the dialog open.
+                                                    Assert.Equal("44,5", l.txtladungvon.Text)
                                                     l.txtladungbis.Text = "40"
                                                     l.bok.PerformClick()
                                                     Assert.True(l.Visible)
@@ -71,7 +74,7 @@ Public Class LoadTests
                                                     l.bok.PerformClick()
                                                 End Sub)
                    f.bladungladeleiter.PerformClick()
-                   Assert.Equal({"N140", "N140 (40) gr", "N140 (40,25) gr", "N140 (40,5) gr", "N140 (40,75) gr", "N140 (41) gr"}, GridTexts(f))
+                   Assert.Equal({"N140 (44,50 gr)", "N140 (40) gr", "N140 (40,25) gr", "N140 (40,5) gr", "N140 (40,75) gr", "N140 (41) gr"}, GridTexts(f))
                    Assert.Equal("41,00", f.txtLadungPulvermenge_gn.Text)
                    Assert.Equal("850", f.txtLadungV0ms.Text)
                End Sub)

@@ -29,6 +29,8 @@ Public Class OverviewTests
                    f.tssuche.PerformClick()
                    Assert.Equal(Path.GetFileName(file), f.tsDateiname.Text)
                    Assert.Equal("Hornady", f.txtGeschossHersteller.Text)
+                   ' The chosen load is the second in the file's list, after "Anderes".
+                   Assert.Equal(powder, f.txtLadungPulver.Text)
                End Sub)
     End Sub
 End Class

@@ -44,8 +44,9 @@ Public Class ShotGroupTests
                    Ui.OnDialog(Of FSCHUSS1)(Sub(s)
                                                 Ui.OnFileDialog(picture)
                                                 s.tsladen.PerformClick()
-                                                ' The first click on the new picture asks for the reference line.
-                                                Ui.Mouse(s.pbschussbild, "Up", New Point(10, 10))
+                                                ' The new picture shows at once and asks for the reference line.
+                                                Assert.Equal(New Size(600, 400), s.pbschussbild.Image.Size)
+                                                Assert.Equal(s.tsreferenzStrecke.Text, s.linfo.Text)
                                                 Measure(s)
                                                 Assert.Equal({Mytexte.breite_gruppe & "=20,0 mm", Mytexte.hoehe_gruppe & "=35,0 mm",
                                                               Mytexte.spannweite & "=36,5 mm", Mytexte.mittlere_abweichung & "=17,5 mm"}, Values(s))
@@ -76,7 +77,6 @@ Public Class ShotGroupTests
                    Ui.OnDialog(Of FSCHUSS1)(Sub(s)
                                                 Ui.OnFileDialog(picture)
                                                 s.tsladen.PerformClick()
-                                                Ui.Mouse(s.pbschussbild, "Up", New Point(10, 10))
                                                 Measure(s)
                                                 s.tcschussgruppe.SelectedIndex = s.tcschussgruppe.TabPages.Count - 1
                                                 Ui.Raise(s.tcschussgruppe, "Click")
