@@ -36,8 +36,8 @@ Public Class FileTests
                    Assert.Equal(0.308, f.cgeschossdiameter.SelectedValue)
                    Assert.Equal("0,4", f.txtGeschossBC.Text)
                    Assert.Equal("150", f.txtgeschossgewicht_gn.Text)
-                   Assert.Equal({"N140", "N150"}, f.dgvLadungen.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("dgvladung_ladung").Value)).ToArray())
-                   f.dgvLadungen.CurrentCell = f.dgvLadungen.Rows(1).Cells("dgvladung_ladung")
+                   Assert.Equal({"N140", "N150"}, LoadTests.GridTexts(f))
+                   LoadTests.Choose(f, 1)
                    Assert.Equal("870", f.txtLadungV0ms.Text)
 
                    ' Save writes to the opened file again.

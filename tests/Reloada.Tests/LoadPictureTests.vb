@@ -30,7 +30,7 @@ Public Class LoadPictureTests
                    ' The picture stays with the load when another load is shown and back.
                    f.bladungadd.PerformClick()
                    Assert.Empty(f.tabladungbilder.TabPages)
-                   f.dgvLadungen.CurrentCell = f.dgvLadungen.Rows(0).Cells("dgvladung_ladung")
+                   LoadTests.Choose(f, 0)
                    page = Assert.Single(f.tabladungbilder.TabPages.Cast(Of TabPage))
 
                    page.Controls.OfType(Of Button).ElementAt(1).PerformClick()

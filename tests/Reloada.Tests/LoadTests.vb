@@ -1,9 +1,9 @@
 Public Class LoadTests
-    Private Shared Function GridTexts(f As FCALC1) As String()
+    Friend Shared Function GridTexts(f As FCALC1) As String()
         Return f.dgvLadungen.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("dgvladung_ladung").Value)).ToArray()
     End Function
 
-    Private Shared Sub Choose(f As FCALC1, row As Integer)
+    Friend Shared Sub Choose(f As FCALC1, row As Integer)
         f.dgvLadungen.CurrentCell = f.dgvLadungen.Rows(row).Cells("dgvladung_ladung")
     End Sub
 

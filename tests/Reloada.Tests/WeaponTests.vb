@@ -57,7 +57,7 @@ Public Class WeaponTests
                    Ui.Raise(f.cladungWaffe, "SelectionChangeCommitted")
                    f.bladungadd.PerformClick()
                    Assert.Equal("", f.cladungWaffe.Text)
-                   f.dgvLadungen.CurrentCell = f.dgvLadungen.Rows(0).Cells("dgvladung_ladung")
+                   LoadTests.Choose(f, 0)
                    Assert.Equal("Sauer 303", f.cladungWaffe.Text)
 
                    ' Mono raises SelectionChanged while it disposes a grid with rows, which the
