@@ -27,7 +27,8 @@ Public NotInheritable Class CsvHelper
                     series.Add(serie)
                     isInSerieRange = False
                 ElseIf isInSerieRange Then
-                    serie.Shots.Add(getShot(fields))
+                    Dim shot = getShot(fields)
+                    If shot IsNot Nothing Then serie.Shots.Add(shot)
                 End If
             Loop
         End Using
@@ -53,11 +54,12 @@ Public NotInheritable Class CsvHelper
     Private Shared Function getShot(fields As String()) As Shot
         Dim shot As Shot
         Try
-            ' Double.Parse uses the current culture's decimal separator.
-            shot = New Shot With {.Nr = Integer.Parse(fields(1)), .Speed = Double.Parse(fields(2)), .Unit = fields(3)}
+            ' The file's fields are comma-separated, so a speed's decimals follow a point whatever the
+            ' culture.
+            shot = New Shot With {.Nr = Integer.Parse(fields(1)), .Speed = Double.Parse(fields(2), Globalization.CultureInfo.InvariantCulture), .Unit = fields(3)}
         Catch ex As Exception
-            ' A row that fails to parse becomes an empty Shot, so the import continues.
-            shot = New Shot
+            ' A row that fails to parse is left out, so the import continues.
+            shot = Nothing
         End Try
 
         Return shot

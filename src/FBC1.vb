@@ -125,7 +125,7 @@ Public Class FBC1
 
             If cv0_vorhanden.Checked Then
                 If IsNumeric(txtv0.Text) Then lv0 = CDbl(txtv0.Text)
-                If lv10 <= 0 Then Exit Sub
+                If lv0 <= 0 Or lv10 <= 0 Then Exit Sub
             ElseIf cv10_vorhanden.Checked Then
                 If lv10 <= 0 Or lv5 <= 0 Then Exit Sub
                 If lv10 > lv5 Then Exit Sub

@@ -157,7 +157,7 @@ Partial Public Class FCALC1
             ' Writing to ClassesRoot can fail without sufficient rights. The failure is swallowed
             ' and startup goes on.
             My.Computer.Registry.ClassesRoot.CreateSubKey(".tlm").SetValue("", "Reloada", Microsoft.Win32.RegistryValueKind.String)
-            My.Computer.Registry.ClassesRoot.CreateSubKey("Reloada\shell\open\command").SetValue("", Application.ExecutablePath & " ""%1"" ", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("Reloada\shell\open\command").SetValue("", """" & Application.ExecutablePath & """ ""%1"" ", Microsoft.Win32.RegistryValueKind.String)
         Catch ex As Exception
 
         End Try

@@ -582,9 +582,10 @@ Partial Public Class FCALC1
                     Exit Sub
                 End If
 
-                ' Example: 15 °C is 59 °F and 1013 hPa is about 29.92 inHg, so the factor is 59 /
-                ' 59 × 29 / 29.92 ≈ 0.97. Without the atmosphere correction the factor is 1.
-                faktor_atmo = konvertiere(mUtils.converter.convert_celsius_fahrenheit, temp) / (59.0#) * (29.0 / konvertiere(mUtils.converter.convert_hPa_inHg, luftdruck))
+                ' The temperature counts from absolute zero (°F + 460). Example: 15 °C is 59 °F and
+                ' 1013.25 hPa is about 29.92 inHg, so the factor is 519 / 519 × 29.92 / 29.92 = 1,
+                ' as without the atmosphere correction.
+                faktor_atmo = (konvertiere(mUtils.converter.convert_celsius_fahrenheit, temp) + 460) / (59.0# + 460) * (29.92 / konvertiere(mUtils.converter.convert_hPa_inHg, luftdruck))
             End If
         End If
 

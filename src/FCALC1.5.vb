@@ -198,8 +198,12 @@ Partial Class FCALC1
         Me._manualchange = True
         LadungTemp = Me._ladungen.Find(Function(m) m.guid = PMguid)
 
-        For Each _tp In Me.tabladungbilder.TabPages
-            _tp.Controls.Clear()
+        ' The old pages are released with their buttons, picture boxes and decoded pictures.
+        For Each _tp As TabPage In Me.tabladungbilder.TabPages.Cast(Of TabPage).ToList
+            For Each pb In _tp.Controls.OfType(Of PictureBox)
+                pb.Image.Dispose()
+            Next
+            _tp.Dispose()
         Next
         Me.tabladungbilder.TabPages.Clear()
 
@@ -329,8 +333,12 @@ Partial Class FCALC1
     Private Sub fill_tabladungbilder(ByVal PMbilder As List(Of cDaten.tBild))
 
         einfrieren(Me, True)
-        For Each _tp In Me.tabladungbilder.TabPages
-            _tp.Controls.Clear()
+        ' The old pages are released with their buttons, picture boxes and decoded pictures.
+        For Each _tp As TabPage In Me.tabladungbilder.TabPages.Cast(Of TabPage).ToList
+            For Each pb In _tp.Controls.OfType(Of PictureBox)
+                pb.Image.Dispose()
+            Next
+            _tp.Dispose()
         Next
         Me.tabladungbilder.TabPages.Clear()
         If PMbilder IsNot Nothing Then

@@ -273,16 +273,13 @@ Public Class FCHRONO1
 
 #Region "additional routines"
 
-    Private Sub clbSeries_Click(sender As Object, e As EventArgs) Handles clbSeries.Click
+    Private Sub clbSeries_ItemCheck(sender As Object, e As ItemCheckEventArgs) Handles clbSeries.ItemCheck
 
-        If IsNothing(clbSeries.SelectedItem) Then Exit Sub
+        Dim selectedItem As KeyValuePair(Of Integer, String) = clbSeries.Items(e.Index)
 
-        Dim selectedItem As KeyValuePair(Of Integer, String) = clbSeries.SelectedItem
-
-        ' The new visibility is the inverse of the checked state read here, so this relies on the
-        ' item still holding its old check state when Click fires. First always finds a match
-        ' because the list items are built from the same _series.
-        _series.Where(Function(s) s.Id = selectedItem.Key).First.IsVisible = Not clbSeries.GetItemChecked(clbSeries.SelectedIndex)
+        ' The new visibility is the check state the item is about to take. First always finds a
+        ' match because the list items are built from the same _series.
+        _series.Where(Function(s) s.Id = selectedItem.Key).First.IsVisible = (e.NewValue = CheckState.Checked)
         fillData()
 
     End Sub

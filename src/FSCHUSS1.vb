@@ -170,13 +170,15 @@ Public Class FSCHUSS1
             If _streukreise.klickeinheit = 0 Then _streukreise.klickeinheit = cDaten.klickeinheit.cm_1
 
             If streukreise.referenzPunkteMitte IsNot Nothing Then
-                _referenzpunkteMitte = streukreise.referenzPunkteMitte
+                _referenzpunkteMitte = New List(Of Point)(streukreise.referenzPunkteMitte)
             End If
 
         End If
 
-        ' bcancel_Click assigns this back to streukreise when the dialog is cancelled.
+        ' bcancel_Click assigns this back to streukreise when the dialog is cancelled. The dialog
+        ' edits copies of the groups' hit lists, so a cancel leaves the caller's lists as they were.
         _streukreiseOrig = _streukreise
+        If _streukreise.streukreisgruppen IsNot Nothing Then _streukreise.streukreisgruppen = _streukreise.streukreisgruppen.Select(Function(g) New cDaten.tStreukreiseGruppe With {.guid = g.guid, .streukreisgruppe = New List(Of Point)(g.streukreisgruppe), .sortnr = g.sortnr, .notiz = g.notiz}).ToList
 
         '-- initial die gruppen befüllen
 
@@ -197,7 +199,7 @@ Public Class FSCHUSS1
             If streukreise.streukreisgruppe Is Nothing Then
                 gruppe.streukreisgruppe = New List(Of Point)
             Else
-                gruppe.streukreisgruppe = _streukreise.streukreisgruppe
+                gruppe.streukreisgruppe = New List(Of Point)(_streukreise.streukreisgruppe)
             End If
 
 
@@ -1459,19 +1461,19 @@ Public Class FSCHUSS1
 
     End Sub
     ''' <summary>
-    ''' This removes the first group without points from the list and the currently selected tab.
-    ''' The caller invokes it right after emptying the selected group.
+    ''' This removes the selected group from the list and its tab. The caller invokes it right
+    ''' after emptying the selected group.
     ''' </summary>
     Private Sub TabRemove()
+        Dim idx As Integer = erm_gruppe()
 
-        For Each gruppe As cDaten.tStreukreiseGruppe In _streukreise.streukreisgruppen
-            If gruppe.streukreisgruppe.Count = 0 Then
-                tcschussgruppe.TabPages.RemoveAt(erm_gruppe)
-                ' Exit Sub right after Remove is needed; continuing a For Each over a changed List
-                ' throws.
-                _streukreise.streukreisgruppen.Remove(gruppe)
-                Exit Sub
-            End If
+        _streukreise.streukreisgruppen.RemoveAt(idx)
+        tcschussgruppe.TabPages.RemoveAt(idx)
+        ' The later tabs move up one place, so their Tag, Name and number follow their group.
+        For i As Integer = idx To tcschussgruppe.TabPages.Count - 2
+            tcschussgruppe.TabPages(i).Tag = i
+            tcschussgruppe.TabPages(i).Name = "tpgruppe" & i
+            tcschussgruppe.TabPages(i).Text = i + 1 & ". " & Mytexte.gruppe
         Next
 
     End Sub

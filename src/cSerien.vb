@@ -8,8 +8,8 @@ Public Class Serie
 
   ReadOnly Property Min As Double
     Get
-      ' A series without a shot list reports 0 rather than throwing.
-      If IsNothing(Shots) Then
+      ' A series without shots reports 0 rather than throwing.
+      If IsNothing(Shots) OrElse Shots.Count = 0 Then
         Return 0
       End If
 
@@ -19,7 +19,7 @@ Public Class Serie
 
   ReadOnly Property Max As Double
     Get
-      If IsNothing(Shots) Then
+      If IsNothing(Shots) OrElse Shots.Count = 0 Then
         Return 0
       End If
 
@@ -29,7 +29,7 @@ Public Class Serie
 
   ReadOnly Property Avg As Double
     Get
-      If IsNothing(Shots) Then
+      If IsNothing(Shots) OrElse Shots.Count = 0 Then
         Return 0
       End If
 
@@ -46,13 +46,13 @@ Public Class Serie
   End Property
 
   ''' <summary>
-  ''' This is the sample standard deviation, dividing by n − 1. With fewer than two shots it returns
-  ''' 0, the Double default.
+  ''' This is the sample standard deviation, dividing by n − 1. Without a shot list or with fewer
+  ''' than two shots it returns 0, the Double default.
   ''' </summary>
   ReadOnly Property SD As Double
     Get
       Dim res As Double
-      If Shots.Count > 1 Then
+      If Not IsNothing(Shots) AndAlso Shots.Count > 1 Then
         For Each sh In Shots
           res += Pow(sh.Speed - Avg, 2)
         Next

@@ -19,6 +19,11 @@ Public Class BallisticCoefficientTests
                                             b.txtdist.Text = "50"
                                             Assert.Equal(Mytexte.entfernung & " " & Mytexte.nicht_korrekt, b.lbc.Text)
                                             Assert.False(b.lbcg7.Visible)
+                                            ' A V0 being typed is left as it is, whatever V10 still holds.
+                                            b.cv10_vorhanden.Checked = False
+                                            b.cv0_vorhanden.Checked = True
+                                            b.txtv0.Text = ""
+                                            Assert.Equal("", b.txtv0.Text)
                                             b.bcancel.PerformClick()
                                         End Sub)
                    f.menBC.PerformClick()

@@ -5,7 +5,7 @@ Public Class ChronoTests
     Public Sub CsvWithTwoSeriesGivesTwoChartSeriesAndTheirFigures()
         Dim csv = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".csv")
         File.WriteAllLines(csv, {"Series,Shot,Speed,Unit", "1,1,850,m/s", "1,2,862,m/s", "1,3,856,m/s", "----,----,----,----",
-                                 "Series,Shot,Speed,Unit", "2,1,900,m/s", "2,2,910,m/s", "----,----,----,----"})
+                                 "Series,Shot,Speed,Unit", "2,1,900,m/s", "2,2,910,m/s", "2,3,905.5,m/s", "----,----,----,----"})
         Ui.Run(Sub()
                    Dim f = Ui.Main()
                    Ui.OnDialog(Of FCHRONO1)(Sub(c)
@@ -21,6 +21,12 @@ Public Class ChronoTests
                                                 Assert.Contains("ES=12 m/s", grid)
                                                 Assert.Contains("SD=6 m/s", grid)
                                                 Assert.Contains("ES=10 m/s", grid)
+                                                ' Only a change of a check shows or hides a series.
+                                                c.clbSeries.SelectedIndex = 0
+                                                Ui.Raise(c.clbSeries, "Click")
+                                                Assert.Equal(2, c.chartSeries.Series.Count)
+                                                c.clbSeries.SetItemChecked(0, False)
+                                                Assert.Equal("Serie 2", Assert.Single(c.chartSeries.Series).Name)
                                                 c.Close()
                                             End Sub)
                    f.tschrono.PerformClick()

@@ -27,9 +27,18 @@ Public Class LoadPictureTests
                    Assert.Equal(Mytexte.spannweite & ": 36,5 " & Mytexte.mm, buttons(0).Text)
                    Assert.Equal("Serie 1", CType(page.Controls.OfType(Of PictureBox).Single().Tag, cDaten.tBild).notiz)
 
-                   ' The picture stays with the load when another load is shown and back.
+                   ' A hit deleted in the group dialog stays on Cancel.
+                   Ui.OnDialog(Of FSCHUSS1)(Sub(s)
+                                                ShotGroupTests.DeleteHit(s)
+                                                s.bcancel.PerformClick()
+                                            End Sub)
+                   buttons(0).PerformClick()
+                   Assert.Equal(3, CType(page.Controls.OfType(Of PictureBox).Single().Tag, cDaten.tBild).streukreise.streukreisgruppen(0).streukreisgruppe.Count)
+
+                   ' The picture stays with the load when another load is shown and back; the page shown before is released.
                    f.bladungadd.PerformClick()
                    Assert.Empty(f.tabladungbilder.TabPages)
+                   Assert.True(page.IsDisposed)
                    LoadTests.Choose(f, 0)
                    page = Assert.Single(f.tabladungbilder.TabPages.Cast(Of TabPage))
 

@@ -31,6 +31,12 @@ Public Class ShotGroupTests
         Next
     End Sub
 
+    ''' <summary>Deletes the first hit of the shown group through its delete cell.</summary>
+    Friend Shared Sub DeleteHit(s As FSCHUSS1)
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+            Invoke(s.dgvSchusspunkte, {New DataGridViewCellEventArgs(4, 0)})
+    End Sub
+
     Private Shared Function Values(s As FSCHUSS1) As String()
         Return s.dgvWerte.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("dgvWerte_key").Value & "=" & r.Cells("dgvWerte_value").Value)).ToArray()
     End Function
@@ -86,6 +92,20 @@ Public Class ShotGroupTests
                                                 Next
                                                 Assert.Equal(Mytexte.breite_gruppe & "=20,0 mm", Values(s)(0))
                                                 Assert.Equal(Mytexte.hoehe_gruppe & "=0,0 mm", Values(s)(1))
+                                                ' A third group; the second, emptied hit by hit, goes and the third takes its place.
+                                                s.tcschussgruppe.SelectedIndex = s.tcschussgruppe.TabPages.Count - 1
+                                                Ui.Raise(s.tcschussgruppe, "Click")
+                                                For Each hit In {New Point(100, 300), New Point(100, 340)}
+                                                    Ui.Mouse(s.pbschussbild, "Up", hit)
+                                                Next
+                                                s.tcschussgruppe.SelectedIndex = 1
+                                                Ui.Raise(s.tcschussgruppe, "Click")
+                                                DeleteHit(s)
+                                                DeleteHit(s)
+                                                Assert.Equal({"1. " & Mytexte.gruppe, "2. " & Mytexte.gruppe, "+"}, s.tcschussgruppe.TabPages.Cast(Of TabPage).Select(Function(p) p.Text).ToArray())
+                                                s.tcschussgruppe.SelectedIndex = 1
+                                                Ui.Raise(s.tcschussgruppe, "Click")
+                                                Assert.Equal(Mytexte.hoehe_gruppe & "=20,0 mm", Values(s)(1))
                                                 ' Removing the group's hits removes the group.
                                                 s.tsreset.PerformClick()
                                                 Assert.Empty(s.dgvWerte.Rows.Cast(Of DataGridViewRow).Where(Function(r) CStr(r.Cells("dgvWerte_key").Value) = Mytexte.breite_gruppe))

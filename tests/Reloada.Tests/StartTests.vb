@@ -11,6 +11,8 @@ Public Class StartTests
                    Assert.Equal(6, f.cladungbewertung.Items.Count)
                    Assert.Equal(5, f.cladungv0quelle.Items.Count)
                    Assert.Equal(New String() {"Ladung", "Flugbahn", "Tabelle", "Drall"}, f.tabmain.TabPages.Cast(Of TabPage).Select(Function(p) p.Text).ToArray())
+                   ' Data files open with the program, its path quoted.
+                   Assert.Equal("""" & Application.ExecutablePath & """ ""%1"" ", Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("Reloada\shell\open\command").GetValue(""))
                End Sub)
     End Sub
 End Class
