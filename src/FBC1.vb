@@ -328,6 +328,7 @@ Public Class FBC1
         g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
 
         g.DrawLine(pen1, 0, 5, pbbckurve.Width, 5)
+        pen1.Dispose()
 
 
     End Sub

@@ -42,7 +42,7 @@ Partial Public Class FCALC1
         Try
             sp.serialisieren_waffe(_waffen, _configpfad + "waffen.xml")
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
         Try
@@ -53,7 +53,7 @@ Partial Public Class FCALC1
             sp.serialisieren_konfiguration(libkonfiguration, _configpfad + "config.xml")
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub

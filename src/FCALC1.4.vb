@@ -65,6 +65,7 @@ Partial Public Class FCALC1
                 gr.DrawCurve(Pens.Black, pointsMarker.ToArray)
             End If
         End If
+        lfont.Dispose()
 
     End Sub
 
@@ -128,6 +129,7 @@ Partial Public Class FCALC1
             ' appearing at the left edge.
             lgb = New LinearGradientBrush(rec, Drawing.Color.Red, Drawing.Color.Yellow, LinearGradientMode.Horizontal)
             gr.FillRectangle(lgb, xset, gelby, breitemax + CInt(abst / 2), yset)
+            lgb.Dispose()
 
             'Stabil
             xset = xset + breitemax
@@ -139,12 +141,14 @@ Partial Public Class FCALC1
             rec = New Rectangle(xset - 1, gelby, breitemax + 1, yset)
             lgb = New LinearGradientBrush(rec, Drawing.Color.Yellow, Drawing.Color.Green, LinearGradientMode.Horizontal)
             gr.FillRectangle(lgb, xset, gelby, breitemax, yset)
+            lgb.Dispose()
 
             'Sehr stabil
             xset = xset + breitemax
             rec = New Rectangle(xset - 1, gelby, abst + 1, yset)
             lgb = New LinearGradientBrush(rec, Color.Green, Color.DarkGreen, LinearGradientMode.Horizontal)
             gr.FillRectangle(lgb, xset, gelby, abst - CInt(abst / 2), yset)
+            lgb.Dispose()
 
             'Markierung Stabilitaetsfaktor
             gr.DrawLine(New Pen(System.Drawing.Color.DimGray, 2), CInt(laenge), gelby, CInt(laenge), gelby + yset + 5)
@@ -168,6 +172,8 @@ Partial Public Class FCALC1
             gr.DrawRectangle(Pens.DarkGray, rec)
             mx = gr.MeasureString(Mytexte.sehr_gut, smallFont).Width
             gr.DrawString(Mytexte.sehr_gut, smallFont, Brushes.DimGray, (fmulti * fmax) - mx - 2, 2)
+            largeFont.Dispose()
+            smallFont.Dispose()
 
         End If
 
@@ -468,6 +474,11 @@ Partial Public Class FCALC1
             dname = dname & "_" & txtGeschossZusatz.Text
         End If
         dname = dname & "_" & zval(txtgeschossgewicht_gn.Text) & Mytexte.grain
+        ' Characters that a file name cannot hold, such as "/" or "\", are left out, so the file
+        ' stays in the data folder.
+        For Each c As Char In IO.Path.GetInvalidFileNameChars().Concat({"\"c})
+            dname = dname.Replace(c, "")
+        Next
         dname = dname & ".tlm"
 
 
@@ -528,9 +539,9 @@ Partial Public Class FCALC1
             fill_geschoss(lgeschoss(0))
         Else
             _ladungen.Clear()
-            System.Guid.NewGuid.ToString()
 
             Dim dnew As New tGeschoss
+            dnew.guid = System.Guid.NewGuid.ToString()
             fill_geschoss(dnew)
         End If
 
@@ -636,7 +647,7 @@ Partial Public Class FCALC1
                 End If
                 fill_geschoss(quickloadgeschoss)
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
             End Try
         ElseIf PMquickloadImportTyp = cSpeichern.quickloadImportTyp.quickloadImportTypLadung Then
             Try

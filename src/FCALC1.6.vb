@@ -46,7 +46,10 @@ Partial Public Class FCALC1
                     ' If reading, resizing or converting the file fails, nothing is added or saved
                     ' and no message is shown.
                     Try
-                        v_image = Drawing.Image.FromFile(.FileName)
+                        ' The file is read through a copy, so it is not kept locked.
+                        Using datei = Drawing.Image.FromFile(.FileName)
+                            v_image = New Bitmap(datei)
+                        End Using
                         ' Pictures wider or taller than 1000 pixels go through bild_anpassen with
                         ' 1000 before they are stored, which limits the size of the stored bytes.
                         If v_image.Width > 1000 Or v_image.Height > 1000 Then
@@ -462,6 +465,9 @@ Partial Public Class FCALC1
                 'Max. 4 Bilder
                 If i_bild = 4 Then Exit For
             Next
+            For Each bild As Image In v_bilder
+                bild.Dispose()
+            Next
 
         ElseIf _drucktyp = drucktyp.drucktypKurve Then
             v_zeile = v_zeile + v_max_item
@@ -514,6 +520,9 @@ Partial Public Class FCALC1
         v_zeile = v_zeile + 1
         v_g.DrawString(copyright_ausdruck(), fntsmall, Brushes.DimGray, CType(v_spalte, Single), CType(v_zeile, Single))
         v_g.DrawString(Today.Date, fntsmall, Brushes.DimGray, CType(v_spalte4, Single), CType(v_zeile, Single))
+        For Each f As Font In {font_std, fntheader, fntsubheader, fntbold, fntstd, fntsmall}
+            f.Dispose()
+        Next
 
     End Sub
     Private Sub tshilfe_Click(sender As Object, e As EventArgs)

@@ -380,14 +380,15 @@ Partial Public Class FCALC1
                 myDictionary.Add(r.guid, show_neue_waffe)
             Next
 
-            ' With no weapons, DataSource is left unchanged, so the combo keeps whatever it was
-            ' bound to before.
+            ' With no weapons, the combo is unbound and offers none.
             If myDictionary.Count > 0 Then
                 With cladungWaffe
                     .DisplayMember = "Value"
                     .ValueMember = "key"
                     .DataSource = New BindingSource(myDictionary, Nothing)
                 End With
+            Else
+                cladungWaffe.DataSource = Nothing
             End If
         End If
         ' The twist combo is refilled from the same weapon list, so both combos always offer the
@@ -420,6 +421,8 @@ Partial Public Class FCALC1
                     .ValueMember = "key"
                     .DataSource = New BindingSource(myDictionary, Nothing)
                 End With
+            Else
+                cdrallwaffe.DataSource = Nothing
             End If
         End If
     End Sub

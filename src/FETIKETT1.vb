@@ -100,7 +100,9 @@ Public Class FETIKETT1
             .PageUnit = GraphicsUnit.Millimeter
 
             'rahmen
-            .DrawRectangle(New Pen(Brushes.DimGray, 0.5), New Rectangle(lleft - 5, top - 5, CInt(zval(txtbreite)), CInt(zval(txthoehe))))
+            Using rahmen As New Pen(Brushes.DimGray, 0.5)
+                .DrawRectangle(rahmen, New Rectangle(lleft - 5, top - 5, CInt(zval(txtbreite)), CInt(zval(txthoehe))))
+            End Using
 
             'Ladedatum
             .DrawString(mTexte.Mytexte.datum, f10I, Brushes.Black, lleft, top)
@@ -137,6 +139,8 @@ Public Class FETIKETT1
 
 
         End With
+        f10.Dispose()
+        f10I.Dispose()
 
     End Sub
 

@@ -93,6 +93,8 @@ Public Class FOPT1
         mgraphics = Graphics.FromImage(mbitmap)
         mgraphics.Clear(pbschussbild.BackColor)
         mPrint.schussbild(PMschussbild, mgraphics, 5, 0, 100, 160)
+        mgraphics.Dispose()
+        If pbschussbild.Image IsNot Nothing Then pbschussbild.Image.Dispose()
         pbschussbild.Image = mbitmap
         GC.Collect()
     End Sub

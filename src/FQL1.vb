@@ -94,7 +94,7 @@ Public Class FQL1
                     hq = val.bezeichnung.Trim.Split(" ").ToList
                     If hq.Count > 1 Then
                         .hersteller = hq(0).Trim
-                        .typ = val.bezeichnung.Trim.Replace(hq(0).Trim, "").Trim
+                        .typ = val.bezeichnung.Trim.Substring(hq(0).Length).Trim
                     Else
                         .hersteller = val.bezeichnung.Trim
                         .typ = ""

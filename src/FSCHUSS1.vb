@@ -414,6 +414,8 @@ Public Class FSCHUSS1
         ' ones, hence Math.Abs.
         scrollpos = fschussbild.AutoScrollPosition
 
+        ' The previous drawing is released, unless it is the loaded picture itself.
+        If pbschussbild.Image IsNot Nothing AndAlso pbschussbild.Image IsNot _schussbild Then pbschussbild.Image.Dispose()
         pbschussbild.Image = Nothing
 
         ' Every call rebuilds the picture from the untouched _schussbild at the current zoom. All
@@ -1076,7 +1078,7 @@ Public Class FSCHUSS1
                         fill_schussgruppen()
 
                     Catch ex As Exception
-
+                        MsgBox(ex.Message, MsgBoxStyle.Critical)
                     End Try
                 End If
             End With

@@ -63,8 +63,8 @@ Public Class FSUCHE1
         For Each sd As String In spath
 
             For Each dfile As String In Directory.GetFiles(sd, "*.tlm")
-                ' A file that fails to read is skipped without notice. Rows already added from it
-                ' stay in the grid.
+                ' A file that fails to read is reported and skipped. Rows already added from it stay
+                ' in the grid.
                 Try
                     speicher.deserialisieren_geschoss(Mygeschosse, dfile)
                     For Each bhata In Mygeschosse
@@ -105,7 +105,7 @@ Public Class FSUCHE1
                         End If
                     Next
                 Catch ex As Exception
-
+                    MsgBox(dfile & vbNewLine & ex.Message, MsgBoxStyle.Critical)
                 End Try
             Next
         Next

@@ -134,7 +134,8 @@ Public Class FWAFFE2
         Try
             fill_waffe_bilder()
         Catch ex As Exception
-
+            einfrieren(Me, False)
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -367,7 +368,10 @@ Public Class FWAFFE2
                 If .ShowDialog = DialogResult.OK Then
                     p.Image = Nothing
                     Try
-                        a_image = Image.FromFile(.FileName)
+                        ' The file is read through a copy, so it is not kept locked.
+                        Using datei = Image.FromFile(.FileName)
+                            a_image = New Bitmap(datei)
+                        End Using
                         ' Pictures larger than 1000 px on either side are reduced before they are
                         ' stored.
                         If a_image.Width > 1000 Or a_image.Height > 1000 Then
@@ -389,6 +393,7 @@ Public Class FWAFFE2
                         pnlWaffeBilder.Controls.Add(p)
                         aktualisiere_bilder()
                     Catch ex As Exception
+                        MsgBox(ex.Message, MsgBoxStyle.Critical)
                     End Try
                 End If
 
@@ -680,6 +685,9 @@ Public Class FWAFFE2
                 Exit For
             End If
 
+        Next
+        For Each bild In dImage
+            bild.Dispose()
         Next
 
         'copy

@@ -262,7 +262,7 @@ Public Class cSpeichern
 
             ' There is no "0" prefix here. Speed is converted only when the unit reads "fps" in
             ' any case; otherwise the value is kept as read.
-            tmpGeschw = zval(i.IniReadValue("chargedata", "MuzzleVel_meas"))
+            tmpGeschw = zval(i.IniReadValue("chargedata", "MuzzleVel_meas").Replace(".", ","))
             If tmpGeschw > 0.0 Then
                 If i.IniReadValue("chargedata", "MVel_meas_unit").ToLower = "fps" Then
                     tmpGeschw = konvertiere(converter.convert_fps_to_ms, tmpGeschw)

@@ -534,6 +534,9 @@ Public Class FKOSTEN1
                 .DrawString(CStr(Today.Date), FORMAT_TITEL, Brushes.DimGray, randrechnts, zeile)
 
             End With
+            For Each f As Font In {FORMAT_KOPF, FORMAT_HEAD1, FORMAT_HEAD2, FORMAT_FIXED, FORMAT_BOLD, FORMAT_TITEL}
+                f.Dispose()
+            Next
 
         End With 'E
 

@@ -83,6 +83,8 @@ Module mPrint
             Next
         End If
 
+        fontWert.Dispose()
+        fontTitel.Dispose()
         print_ladungen = PMgraphics
 
     End Function
@@ -136,7 +138,7 @@ Module mPrint
                         ' eine Ziffer
                         PMgraphics.DrawString("GEE", fontSchussbildzentimeter, Brushes.DimGray, PMleft + 2, PMtop + (i * 10) - 3)
 
-                        PMgraphics.DrawString((8 - i) & " cm", fontSchussbildzentimeter, Brushes.DimGray, rechteckschussbildLinks + (i * 10) - 3, PMtop + PMschussbildHoehe + 2, stringFormat)
+                        PMgraphics.DrawString(((8 - i) * -1) & " cm", fontSchussbildzentimeter, Brushes.DimGray, rechteckschussbildLinks + (i * 10) - 3, PMtop + PMschussbildHoehe + 2, stringFormat)
                     Else
                         ' horizontale Linien
                         PMgraphics.DrawLine(New Pen(Color.Black, 0.5), rechteckschussbildLinks, PMtop + (i * 10), rechteckschussbildLinks + PMschussbildHoehe, PMtop + (i * 10))
@@ -176,7 +178,7 @@ Module mPrint
                         ' eine Ziffer
                         PMgraphics.DrawString("GEE", fontSchussbildzentimeter, Brushes.DimGray, PMleft + 2, PMtop + (i * 10) - 3)
 
-                        PMgraphics.DrawString((8 - i) & " cm", fontSchussbildzentimeter, Brushes.DimGray, rechteckschussbildLinks + (i * 10) - 3, PMtop + PMschussbildHoehe + 2, stringFormat)
+                        PMgraphics.DrawString(((8 - i) * -1) & " cm", fontSchussbildzentimeter, Brushes.DimGray, rechteckschussbildLinks + (i * 10) - 3, PMtop + PMschussbildHoehe + 2, stringFormat)
 
                     Else
                         ' horizontale Linien
@@ -294,6 +296,8 @@ Module mPrint
                 PMgraphics.DrawRectangle(New Pen(Color.Black, 10), PMschussbildMitte - CInt(Hilfskreis / 2), PMtop + 60 + 3, Hilfskreis, Hilfskreis)
 
         End Select
+        fontSchussbildzentimeter.Dispose()
+        stringFormat.Dispose()
         Return PMgraphics
 
     End Function
