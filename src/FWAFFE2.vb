@@ -144,6 +144,11 @@ Public Class FWAFFE2
         ' Paired with einfrieren(Me, False) at the end of the rebuild.
         einfrieren(Me, True)
 
+        ' The old boxes and buttons are released with their pictures.
+        For Each ctl As Control In pnlWaffeBilder.Controls.Cast(Of Control).ToList
+            If TypeOf ctl Is PictureBox AndAlso CType(ctl, PictureBox).Image IsNot Nothing Then CType(ctl, PictureBox).Image.Dispose()
+            ctl.Dispose()
+        Next
         pnlWaffeBilder.Controls.Clear()
         pnlWaffeBilder.AutoScroll = True
         Dim bild As PictureBox
