@@ -198,13 +198,7 @@ Partial Class FCALC1
         Me._manualchange = True
         LadungTemp = Me._ladungen.Find(Function(m) m.guid = PMguid)
 
-        ' The old pages are released with their buttons, picture boxes and decoded pictures.
-        For Each _tp As TabPage In Me.tabladungbilder.TabPages.Cast(Of TabPage).ToList
-            For Each pb In _tp.Controls.OfType(Of PictureBox)
-                pb.Image.Dispose()
-            Next
-            _tp.Dispose()
-        Next
+        tabladungbilder_freigeben()
         Me.tabladungbilder.TabPages.Clear()
 
         Try
@@ -330,16 +324,21 @@ Partial Class FCALC1
             Return kaliber.bezeichnung
         End If
     End Function
-    Private Sub fill_tabladungbilder(ByVal PMbilder As List(Of cDaten.tBild))
-
-        einfrieren(Me, True)
-        ' The old pages are released with their buttons, picture boxes and decoded pictures.
+    ''' <summary>
+    ''' Releases the picture pages with their buttons, picture boxes and decoded pictures.
+    ''' </summary>
+    Private Sub tabladungbilder_freigeben()
         For Each _tp As TabPage In Me.tabladungbilder.TabPages.Cast(Of TabPage).ToList
             For Each pb In _tp.Controls.OfType(Of PictureBox)
                 pb.Image.Dispose()
             Next
             _tp.Dispose()
         Next
+    End Sub
+    Private Sub fill_tabladungbilder(ByVal PMbilder As List(Of cDaten.tBild))
+
+        einfrieren(Me, True)
+        tabladungbilder_freigeben()
         Me.tabladungbilder.TabPages.Clear()
         If PMbilder IsNot Nothing Then
             For Each bild In PMbilder
