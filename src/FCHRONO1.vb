@@ -279,7 +279,11 @@ Public Class FCHRONO1
 
         ' The new visibility is the check state the item is about to take. First always finds a
         ' match because the list items are built from the same _series.
-        _series.Where(Function(s) s.Id = selectedItem.Key).First.IsVisible = (e.NewValue = CheckState.Checked)
+        Dim serie As Serie = _series.Where(Function(s) s.Id = selectedItem.Key).First
+        ' Filling the list checks the items of series that are already visible; fillSeriesList's
+        ' caller draws them once afterwards.
+        If serie.IsVisible = (e.NewValue = CheckState.Checked) Then Exit Sub
+        serie.IsVisible = (e.NewValue = CheckState.Checked)
         fillData()
 
     End Sub
