@@ -5,6 +5,7 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Partial Public Class FCALC1
     Inherits System.Windows.Forms.Form
 
+#Region "Designer"
     'Wird vom Windows Form-Designer benötigt.
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
@@ -18,6 +19,7 @@ Partial Public Class FCALC1
             MyBase.Dispose(disposing)
         End Try
     End Sub
+#End Region
 
     ''' <summary>
     ''' ResizeEnd fires only after a drag-resize ends, not on every step, so the pictures are
