@@ -490,7 +490,7 @@ Partial Public Class FCALC1
         Me.dgvFlugbahn.ClearSelection()
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles cwinkel.CheckedChanged
+    Private Sub cwinkel_CheckedChanged(sender As Object, e As EventArgs) Handles cwinkel.CheckedChanged
         ' Showing the panel moves the focus to the measuring point, then the curve is recalculated
         ' with the angle included.
         If Me.cwinkel.Checked = True Then

@@ -290,7 +290,7 @@ Partial Public Class FCALC1
         _manualchange = False
     End Sub
 
-    Private Sub txtgeschossgewicht_gr_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtgeschossgewicht_gn.TextChanged
+    Private Sub txtgeschossgewicht_gn_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtgeschossgewicht_gn.TextChanged
         If _manualchange = True Then
             Return
         End If
@@ -359,7 +359,7 @@ Partial Public Class FCALC1
         save_ladung(False)
     End Sub
 
-    Private Sub txtGeschossV0ms_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLadungV0ms.TextChanged
+    Private Sub txtLadungV0ms_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLadungV0ms.TextChanged
         If _manualchange = True Then
             Return
         End If
@@ -373,7 +373,7 @@ Partial Public Class FCALC1
         save_ladung(False)
     End Sub
 
-    Private Sub txtGeschossV0fps_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLadungV0fps.TextChanged
+    Private Sub txtLadungV0fps_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLadungV0fps.TextChanged
         If _manualchange = True Then
             Return
         End If

@@ -64,7 +64,7 @@ Partial Public Class FCALC1
     Private Sub menspeichernunter_Click(sender As Object, e As EventArgs) Handles menspeichernunter.Click
         speichernunter()
     End Sub
-    Private Sub DruckenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mendrucken.Click
+    Private Sub mendrucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mendrucken.Click
         drucken(cDaten.drucktyp.drucktypLadung)
     End Sub
     Private Sub menexit_Click(sender As Object, e As EventArgs) Handles menexit.Click

@@ -962,7 +962,7 @@ Public Class FSCHUSS1
         fill_schussgruppen()
     End Sub
 
-    Private Sub tsreferenz10mm_Click(sender As Object, e As EventArgs) Handles tsreferenzStrecke.Click
+    Private Sub tsreferenzStrecke_Click(sender As Object, e As EventArgs) Handles tsreferenzStrecke.Click
         _referenz_strecke_erm = True
         pbschussbild.Cursor = Cursors.Cross
         _referenzStrecke.Clear()
@@ -1260,7 +1260,7 @@ Public Class FSCHUSS1
     End Sub
 
 
-    Private Sub cgeschossdiameter_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cdiameter.SelectionChangeCommitted
+    Private Sub cdiameter_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cdiameter.SelectionChangeCommitted
         Try
             _diameter = cdiameter.SelectedValue
             fill_schussgruppen()
@@ -1287,7 +1287,7 @@ Public Class FSCHUSS1
 
         End Try
     End Sub
-    Private Sub cklick_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cklickeinheit.SelectionChangeCommitted
+    Private Sub cklickeinheit_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cklickeinheit.SelectionChangeCommitted
         Try
             _streukreise.klickeinheit = cklickeinheit.SelectedValue
             fill_schussgruppen()
