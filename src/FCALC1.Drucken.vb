@@ -160,7 +160,7 @@ Partial Public Class FCALC1
     Private Sub txtLadungPulver_LostFocus(sender As Object, e As EventArgs) Handles txtLadungPulver.LostFocus
         save_ladung()
     End Sub
-    Private Sub txtLadnungPulvermenge_gn_LostFocus(sender As Object, e As EventArgs) Handles _
+    Private Sub txtLadungPulvermenge_LostFocus(sender As Object, e As EventArgs) Handles _
         txtLadungPulvermenge_gn.LostFocus, _
         txtLadungPulvermenge_gr.LostFocus
 
@@ -249,13 +249,12 @@ Partial Public Class FCALC1
     ''' </summary>
     Private Sub pddrucken_PrintPage(sender As Object, e As PrintPageEventArgs) Handles pddrucken.PrintPage
 
-        Dim font_std As New Font("Arial", 10)
         Dim i_bild As Integer
         Dim pb As PictureBox
         Dim v_bilder As New List(Of Image)
         Dim v_zeile, v_spalte, v_spalte1, v_spalte2, v_spalte4, _
             v_spalte_geschossdaten, v_spalte_ladungsdaten As Integer
-        Dim fntheader, fntsubheader, fntbold, fntstd, _
+        Dim fntheader, fntsubheader, fntstd, fntbold, _
             fntsmall As Font
         Dim v_string As String
         Dim v_ratio As Double
@@ -283,8 +282,8 @@ Partial Public Class FCALC1
 
         fntheader = New Font("Arial", 16, FontStyle.Bold)
         fntsubheader = New Font("Arial", 14, FontStyle.Bold)
-        fntbold = New Font("Arial", 11, FontStyle.Regular)
-        fntstd = New Font("Arial", 11, FontStyle.Bold)
+        fntstd = New Font("Arial", 11, FontStyle.Regular)
+        fntbold = New Font("Arial", 11, FontStyle.Bold)
         fntsmall = New Font("Arial", 9, FontStyle.Regular)
 
         v_string = ""
@@ -300,109 +299,109 @@ Partial Public Class FCALC1
 
         'Überschrift Header/Subheader
         If _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then
-            v_g.DrawString(My.Application.Info.ProductName, fntsubheader, Brushes.Black, CType(v_spalte, Single), CType(v_zeile, Single))
+            v_g.DrawString(My.Application.Info.ProductName, fntsubheader, Brushes.Black, v_spalte, v_zeile)
         Else
-            v_g.DrawString(v_string, fntsubheader, Brushes.Black, CType(v_spalte, Single), CType(v_zeile, Single))
+            v_g.DrawString(v_string, fntsubheader, Brushes.Black, v_spalte, v_zeile)
         End If
 
         ' The rule lies 2 mm under the text line, and the next line starts 10 mm below the
         ' heading.
-        v_g.DrawLine(New Pen(Color.DimGray, 0.5), CType(v_spalte, Integer), CType(v_zeile + v_max_item + 2, Integer), CType(v_papersizewidth - v_spalte, Integer), CType(v_zeile + v_max_item + 2, Integer))
+        v_g.DrawLine(New Pen(Color.DimGray, 0.5), v_spalte, v_zeile + v_max_item + 2, v_papersizewidth - v_spalte, v_zeile + v_max_item + 2)
         v_zeile = v_zeile + (v_max_item + v_max_item)
 
 
         'Geschoss-Details
-        v_g.DrawString(Mytexte.diameter, fntstd, Brushes.Black, CType(v_spalte, Single), CType(v_zeile, Single))
+        v_g.DrawString(Mytexte.diameter, fntbold, Brushes.Black, v_spalte, v_zeile)
         If Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then
-            v_g.DrawString(cgeschossdiameter.Text, fntstd, Brushes.Black, CType(v_spalte_geschossdaten, Single), CType(v_zeile, Single))
+            v_g.DrawString(cgeschossdiameter.Text, fntbold, Brushes.Black, v_spalte_geschossdaten, v_zeile)
         End If
-        If _drucktyp = drucktyp.drucktypEinschussScheibe Or _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(Mytexte.datum, fntstd, Brushes.Black, CType(v_spalte_ladungsdaten, Single), CType(v_zeile, Single))
+        If _drucktyp = drucktyp.drucktypEinschussScheibe Or _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(Mytexte.datum, fntbold, Brushes.Black, v_spalte_ladungsdaten, v_zeile)
 
         v_zeile = v_zeile + v_max_item
-        v_g.DrawString(Mytexte.bc, fntstd, Brushes.Black, CType(v_spalte, Single), CType(v_zeile, Single))
+        v_g.DrawString(Mytexte.bc, fntbold, Brushes.Black, v_spalte, v_zeile)
         ' Values where zval gives Nothing are left blank instead of printed.
-        If Not zval(txtGeschossBC.Text) = Nothing And Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(zval(txtGeschossBC.Text), fntbold, Brushes.Black, CType(v_spalte_geschossdaten, Single), CType(v_zeile, Single))
-        If _drucktyp = drucktyp.drucktypEinschussScheibe Or _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(Mytexte.entfernung, fntstd, Brushes.Black, CType(v_spalte_ladungsdaten, Single), CType(v_zeile, Single))
+        If Not zval(txtGeschossBC.Text) = Nothing And Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(zval(txtGeschossBC.Text), fntstd, Brushes.Black, v_spalte_geschossdaten, v_zeile)
+        If _drucktyp = drucktyp.drucktypEinschussScheibe Or _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(Mytexte.entfernung, fntbold, Brushes.Black, v_spalte_ladungsdaten, v_zeile)
 
 
         v_zeile = v_zeile + v_max_item
-        v_g.DrawString(Mytexte.gewicht, fntstd, Brushes.Black, CType(v_spalte, Single), CType(v_zeile, Single))
+        v_g.DrawString(Mytexte.gewicht, fntbold, Brushes.Black, v_spalte, v_zeile)
         If Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then
-            v_g.DrawString(zval(txtgeschossgewicht_g.Text) & " " & Mytexte.gramm & "  /  " & zval(txtgeschossgewicht_gn.Text) & " " & Mytexte.grain, fntbold, Brushes.Black, CType(v_spalte_geschossdaten, Single), CType(v_zeile, Single))
+            v_g.DrawString(zval(txtgeschossgewicht_g.Text) & " " & Mytexte.gramm & "  /  " & zval(txtgeschossgewicht_gn.Text) & " " & Mytexte.grain, fntstd, Brushes.Black, v_spalte_geschossdaten, v_zeile)
         End If
 
         v_zeile = v_zeile + v_max_item
-        v_g.DrawString(Mytexte.laenge, fntstd, Brushes.Black, CType(v_spalte, Single), CType(v_zeile, Single))
+        v_g.DrawString(Mytexte.laenge, fntbold, Brushes.Black, v_spalte, v_zeile)
         If Not zval(txtGeschossLaenge_mm.Text) = Nothing And Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then
-            v_g.DrawString(zval(txtGeschossLaenge_mm.Text) & " " & Mytexte.mm & "  /  " & zval(txtGeschossLaenge_in.Text) & " " & Mytexte.zoll, fntbold, Brushes.Black, CType(v_spalte_geschossdaten, Single), CType(v_zeile, Single))
+            v_g.DrawString(zval(txtGeschossLaenge_mm.Text) & " " & Mytexte.mm & "  /  " & zval(txtGeschossLaenge_in.Text) & " " & Mytexte.zoll, fntstd, Brushes.Black, v_spalte_geschossdaten, v_zeile)
         End If
 
-        If _drucktyp = drucktyp.drucktypEinschussScheibe Or _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(Mytexte.schuetze, fntstd, Brushes.Black, CType(v_spalte_ladungsdaten, Single), CType(v_zeile, Single))
+        If _drucktyp = drucktyp.drucktypEinschussScheibe Or _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(Mytexte.schuetze, fntbold, Brushes.Black, v_spalte_ladungsdaten, v_zeile)
 
         v_zeile = v_zeile + v_max_item
         v_zeile = v_zeile + v_max_item
 
         'Header Sektion Ladungen, wenn mehr als 1 Ladung
         If _drucktyp = drucktyp.drucktypLadungAlle Then
-            v_g.DrawString(Mytexte.ladungen, fntsubheader, Brushes.Black, CType(v_spalte, Single), CType(v_zeile, Single))
-            v_g.DrawLine(New Pen(Color.DimGray, 0.5), CType(v_spalte, Integer), CType(v_zeile + v_max_item + 2, Integer), CType(v_papersizewidth - v_spalte, Integer), CType(v_zeile + v_max_item + 2, Integer))
+            v_g.DrawString(Mytexte.ladungen, fntsubheader, Brushes.Black, v_spalte, v_zeile)
+            v_g.DrawLine(New Pen(Color.DimGray, 0.5), v_spalte, v_zeile + v_max_item + 2, v_papersizewidth - v_spalte, v_zeile + v_max_item + 2)
             v_zeile = v_zeile + (v_max_item + v_max_item)
 
         Else
             If Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then
-                v_g.DrawString(Mytexte.ladung & " (" & dtLadungDatum.Value.Date & ")", fntsubheader, Brushes.Black, CType(v_spalte, Single), CType(v_zeile, Single))
+                v_g.DrawString(Mytexte.ladung & " (" & dtLadungDatum.Value.Date & ")", fntsubheader, Brushes.Black, v_spalte, v_zeile)
             Else
-                v_g.DrawString(Mytexte.ladung, fntsubheader, Brushes.Black, CType(v_spalte, Single), CType(v_zeile, Single))
+                v_g.DrawString(Mytexte.ladung, fntsubheader, Brushes.Black, v_spalte, v_zeile)
             End If
-            v_g.DrawLine(New Pen(Color.DimGray, 0.5), CType(v_spalte, Integer), CType(v_zeile + v_max_item + 2, Integer), CType(v_papersizewidth - v_spalte, Integer), CType(v_zeile + v_max_item + 2, Integer))
+            v_g.DrawLine(New Pen(Color.DimGray, 0.5), v_spalte, v_zeile + v_max_item + 2, v_papersizewidth - v_spalte, v_zeile + v_max_item + 2)
             v_zeile = v_zeile + (v_max_item + v_max_item)
 
-            v_g.DrawString(lLadungBezeichnung.Text, fntstd, Brushes.Black, CType(v_spalte, Single), CType(v_zeile, Single))
-            If Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(txtLadungBezeichnung.Text, fntstd, Brushes.Black, CType(v_spalte_geschossdaten, Single), CType(v_zeile, Single))
+            v_g.DrawString(lLadungBezeichnung.Text, fntbold, Brushes.Black, v_spalte, v_zeile)
+            If Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(txtLadungBezeichnung.Text, fntbold, Brushes.Black, v_spalte_geschossdaten, v_zeile)
 
             v_zeile = v_zeile + v_max_item
-            v_g.DrawString(lladungPulver.Text, fntstd, Brushes.Black, CType(v_spalte, Single), CType(v_zeile, Single))
-            If Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(txtLadungPulver.Text, fntbold, Brushes.Black, CType(v_spalte_geschossdaten, Single), CType(v_zeile, Single))
+            v_g.DrawString(lladungPulver.Text, fntbold, Brushes.Black, v_spalte, v_zeile)
+            If Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(txtLadungPulver.Text, fntstd, Brushes.Black, v_spalte_geschossdaten, v_zeile)
 
             v_zeile = v_zeile + v_max_item
-            v_g.DrawString(lLadnungPulvermenge_gn.Text, fntstd, Brushes.Black, CType(v_spalte, Single), CType(v_zeile, Single))
-            If Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(zformat(zval(txtLadungPulvermenge_gn.Text), 2) & " " & lLadnungPulvermenge_gn2.Text & " / " & zformat(zval(txtLadungPulvermenge_gr.Text), 2) & " " & lLadnungPulvermenge_gr2.Text, fntbold, Brushes.Black, CType(v_spalte_geschossdaten, Single), CType(v_zeile, Single))
-            v_g.DrawString(lLadungV0.Text, fntstd, Brushes.Black, CType(v_spalte_ladungsdaten, Single), CType(v_zeile, Single))
-            If Not zval(txtLadungV0ms.Text) = Nothing And Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(zval(txtLadungV0ms.Text) & " " & lLadungV0ms.Text & "  /  " & zval(txtLadungV0fps.Text) & " " & lLadungV0fps.Text, fntbold, Brushes.Black, CType(v_spalte1, Single), CType(v_zeile, Single))
+            v_g.DrawString(lLadnungPulvermenge_gn.Text, fntbold, Brushes.Black, v_spalte, v_zeile)
+            If Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(zformat(zval(txtLadungPulvermenge_gn.Text), 2) & " " & lLadnungPulvermenge_gn2.Text & " / " & zformat(zval(txtLadungPulvermenge_gr.Text), 2) & " " & lLadnungPulvermenge_gr2.Text, fntstd, Brushes.Black, v_spalte_geschossdaten, v_zeile)
+            v_g.DrawString(lLadungV0.Text, fntbold, Brushes.Black, v_spalte_ladungsdaten, v_zeile)
+            If Not zval(txtLadungV0ms.Text) = Nothing And Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(zval(txtLadungV0ms.Text) & " " & lLadungV0ms.Text & "  /  " & zval(txtLadungV0fps.Text) & " " & lLadungV0fps.Text, fntstd, Brushes.Black, v_spalte1, v_zeile)
 
             v_zeile = v_zeile + v_max_item
-            v_g.DrawString(lLadungHuelse.Text, fntstd, Brushes.Black, CType(v_spalte, Single), CType(v_zeile, Single))
-            If Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(txtLadungHuelse.Text, fntbold, Brushes.Black, CType(v_spalte_geschossdaten, Single), CType(v_zeile, Single))
+            v_g.DrawString(lLadungHuelse.Text, fntbold, Brushes.Black, v_spalte, v_zeile)
+            If Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(txtLadungHuelse.Text, fntstd, Brushes.Black, v_spalte_geschossdaten, v_zeile)
 
-            v_g.DrawString(lLadungZuender.Text, fntstd, Brushes.Black, CType(v_spalte_ladungsdaten, Single), CType(v_zeile, Single))
-            If Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(txtLadungZuender.Text, fntbold, Brushes.Black, CType(v_spalte1, Single), CType(v_zeile, Single))
-
-            v_zeile = v_zeile + v_max_item
-
-            v_g.DrawString(lLadungPatronenlaenge_mm.Text, fntstd, Brushes.Black, CType(v_spalte, Single), CType(v_zeile, Single))
-            If Not zval(txtLadungPatronenlaenge_mm.Text) = Nothing And Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(zval(txtLadungPatronenlaenge_mm.Text) & " " & lLadungPatronenlaenge_mm2.Text, fntbold, Brushes.Black, CType(v_spalte_geschossdaten, Single), CType(v_zeile, Single))
+            v_g.DrawString(lLadungZuender.Text, fntbold, Brushes.Black, v_spalte_ladungsdaten, v_zeile)
+            If Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(txtLadungZuender.Text, fntstd, Brushes.Black, v_spalte1, v_zeile)
 
             v_zeile = v_zeile + v_max_item
-            v_g.DrawString(lLadungHuelsenlaenge.Text, fntstd, Brushes.Black, CType(v_spalte, Single), CType(v_zeile, Single))
-            If Not zval(txtLadungHuelsenlaenge.Text) = Nothing And Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(zval(txtLadungHuelsenlaenge.Text) & " " & lLadungHuelsenlaenge2.Text, fntbold, Brushes.Black, CType(v_spalte_geschossdaten, Single), CType(v_zeile, Single))
 
-            v_g.DrawString(lLadungHuelsenvolumen.Text, fntstd, Brushes.Black, CType(v_spalte_ladungsdaten, Single), CType(v_zeile, Single))
-            If Not zval(txtLadungHuelsenvolumen.Text) = Nothing And Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(zval(txtLadungHuelsenvolumen.Text) & " " & lLadungHuelsenvolumen_imp.Text, fntbold, Brushes.Black, CType(v_spalte1, Single), CType(v_zeile, Single))
+            v_g.DrawString(lLadungPatronenlaenge_mm.Text, fntbold, Brushes.Black, v_spalte, v_zeile)
+            If Not zval(txtLadungPatronenlaenge_mm.Text) = Nothing And Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(zval(txtLadungPatronenlaenge_mm.Text) & " " & lLadungPatronenlaenge_mm2.Text, fntstd, Brushes.Black, v_spalte_geschossdaten, v_zeile)
+
+            v_zeile = v_zeile + v_max_item
+            v_g.DrawString(lLadungHuelsenlaenge.Text, fntbold, Brushes.Black, v_spalte, v_zeile)
+            If Not zval(txtLadungHuelsenlaenge.Text) = Nothing And Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(zval(txtLadungHuelsenlaenge.Text) & " " & lLadungHuelsenlaenge2.Text, fntstd, Brushes.Black, v_spalte_geschossdaten, v_zeile)
+
+            v_g.DrawString(lLadungHuelsenvolumen.Text, fntbold, Brushes.Black, v_spalte_ladungsdaten, v_zeile)
+            If Not zval(txtLadungHuelsenvolumen.Text) = Nothing And Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then v_g.DrawString(zval(txtLadungHuelsenvolumen.Text) & " " & lLadungHuelsenvolumen_imp.Text, fntstd, Brushes.Black, v_spalte1, v_zeile)
 
             v_zeile = v_zeile + v_max_item
             ' The weapon line and the twist line are only printed when a weapon is selected.
             If cladungWaffe.SelectedValue <> "" Then
-                v_g.DrawString(lLadungWaffe.Text, fntstd, Brushes.Black, CType(v_spalte, Single), CType(v_zeile, Single))
+                v_g.DrawString(lLadungWaffe.Text, fntbold, Brushes.Black, v_spalte, v_zeile)
                 If Not _drucktyp = drucktyp.drucktypEinschussScheibeLeer Then
-                    v_g.DrawString(cladungWaffe.Text, fntbold, Brushes.Black, CType(v_spalte_geschossdaten, Single), CType(v_zeile, Single))
+                    v_g.DrawString(cladungWaffe.Text, fntstd, Brushes.Black, v_spalte_geschossdaten, v_zeile)
 
                     Dim v_drall As Double = erm_waffe_drall()
 
                     'Drall ist nicht bei jedem Gewehr angegeben
                     If v_drall > 0 Then
                         v_zeile = v_zeile + v_max_item
-                        v_g.DrawString(Mytexte.drall, fntstd, Brushes.Black, CType(v_spalte, Single), CType(v_zeile, Single))
-                        v_g.DrawString(v_drall & " " & Mytexte.zoll, fntbold, Brushes.Black, CType(v_spalte_geschossdaten, Single), CType(v_zeile, Single))
+                        v_g.DrawString(Mytexte.drall, fntbold, Brushes.Black, v_spalte, v_zeile)
+                        v_g.DrawString(v_drall & " " & Mytexte.zoll, fntstd, Brushes.Black, v_spalte_geschossdaten, v_zeile)
                     End If
                 End If
 
@@ -516,11 +515,11 @@ Partial Public Class FCALC1
 
         ' The footer position is fixed and does not depend on how far the content reached.
         v_zeile = 277
-        v_g.DrawLine(New Pen(Color.DimGray, 0.5), CType(v_spalte, Integer), CType(v_zeile, Integer), CType(v_papersizewidth - v_spalte, Integer), CType(v_zeile, Integer))
+        v_g.DrawLine(New Pen(Color.DimGray, 0.5), v_spalte, v_zeile, v_papersizewidth - v_spalte, v_zeile)
         v_zeile = v_zeile + 1
-        v_g.DrawString(copyright_ausdruck(), fntsmall, Brushes.DimGray, CType(v_spalte, Single), CType(v_zeile, Single))
-        v_g.DrawString(Today.Date, fntsmall, Brushes.DimGray, CType(v_spalte4, Single), CType(v_zeile, Single))
-        For Each f As Font In {font_std, fntheader, fntsubheader, fntbold, fntstd, fntsmall}
+        v_g.DrawString(copyright_ausdruck(), fntsmall, Brushes.DimGray, v_spalte, v_zeile)
+        v_g.DrawString(Today.Date, fntsmall, Brushes.DimGray, v_spalte4, v_zeile)
+        For Each f As Font In {fntheader, fntsubheader, fntstd, fntbold, fntsmall}
             f.Dispose()
         Next
 

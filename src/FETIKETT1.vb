@@ -61,7 +61,6 @@ Public Class FETIKETT1
         Dim top, lleft, cw As Integer
         Dim geschossTMP As String = ""
         Dim pulverTMP As String = ""
-        Dim f10 As New Font("Arial", 11, FontStyle.Regular)
         Dim f10I As New Font("Arial", 10, FontStyle.Bold)
 
 
@@ -139,7 +138,6 @@ Public Class FETIKETT1
 
 
         End With
-        f10.Dispose()
         f10I.Dispose()
 
     End Sub
