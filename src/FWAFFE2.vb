@@ -471,9 +471,8 @@ Public Class FWAFFE2
 
     Private Sub pddrucken_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles pddrucken.PrintPage
 
-        Dim dueFont As New Font("Arial", 10)
         Dim pBox As PictureBox
-        Dim cBreite As Integer
+        Dim dBildHoehe As Integer
         Dim dAusgabe As String = ""
         Dim dImage As New List(Of Image)
 
@@ -489,14 +488,13 @@ Public Class FWAFFE2
         Dim dzaehler As Integer
         Dim d_left As Integer
 
-        Dim FontText As New Font("Arial", 16, FontStyle.Bold)
         Dim FontHeader As New Font("Arial", 14, FontStyle.Bold)
         Dim FontGroup As New Font("Arial", 11, FontStyle.Regular)
         Dim FontTextBold As New Font("Arial", 11, FontStyle.Bold)
         Dim FontCopy As New Font("Arial", 9, FontStyle.Regular)
 
         Dim bild As Image
-        Dim daktor As Double
+        Dim dFaktor As Double
 
         Dim G As Graphics = e.Graphics
 
@@ -654,10 +652,10 @@ Public Class FWAFFE2
         ' A single picture gets a 170 mm box. Otherwise each picture gets 85 mm, two per row, and
         ' at most four are drawn.
         If dImage.Count = 1 Then
-            cBreite = 170
+            dBildHoehe = 170
             dBildBreite = 170
         Else
-            cBreite = 85
+            dBildHoehe = 85
             dBildBreite = 85
         End If
         dtop = dtop + dZeile_Hoehe
@@ -670,17 +668,17 @@ Public Class FWAFFE2
             ' a 4:3 landscape picture at 85 mm is drawn 85 x 64 mm; a 3:4 portrait picture is
             ' drawn 64 x 85 mm.
             If bild.Width >= bild.Height Then
-                daktor = bild.Width / bild.Height
-                G.DrawImage(bild, New Rectangle(d_left, dtop, dBildBreite, CType(cBreite / daktor, Integer)))
+                dFaktor = bild.Width / bild.Height
+                G.DrawImage(bild, New Rectangle(d_left, dtop, dBildBreite, CType(dBildHoehe / dFaktor, Integer)))
             Else
-                daktor = bild.Height / bild.Width
-                G.DrawImage(bild, New Rectangle(d_left, dtop, CType(dBildBreite / daktor, Integer), cBreite))
+                dFaktor = bild.Height / bild.Width
+                G.DrawImage(bild, New Rectangle(d_left, dtop, CType(dBildBreite / dFaktor, Integer), dBildHoehe))
             End If
 
             ' The counter starts at 0. An even count moves right by 90 mm; an odd count starts a
             ' new row 90 mm lower at the left edge.
             If dzaehler Mod 2 <> 0 Then
-                dtop = dtop + (cBreite + 5)
+                dtop = dtop + (dBildHoehe + 5)
                 d_left = dleft1
             Else
                 d_left = d_left + dBildBreite + 5
