@@ -33,8 +33,7 @@ Public Class Serie
         Return 0
       End If
 
-      Dim res = Shots.Average(Function(s) s.Speed)
-      Return res
+      Return Shots.Average(Function(s) s.Speed)
     End Get
   End Property
 

@@ -36,15 +36,11 @@ Public Class cStreukreis_bere
   End Function
 
   Public Function entfernung(PMpunkt1 As Point, PMpunkt2 As Point) As Integer
-    Dim res As Integer
-
     Dim x = PMpunkt1.X - PMpunkt2.X
     Dim y = PMpunkt1.Y - PMpunkt2.Y
 
     ' Rounds to whole pixels, away from zero; offsets 3 and 4 give 5.
-    res = CInt(Math.Round(Math.Sqrt(x * x + y * y), MidpointRounding.AwayFromZero))
-
-    Return res
+    Return CInt(Math.Round(Math.Sqrt(x * x + y * y), MidpointRounding.AwayFromZero))
   End Function
 
 End Class

@@ -255,7 +255,7 @@ Module mUtils
         ' The longer side is set to PMmaxgroesse and the shorter side keeps the aspect ratio. A
         ' 400x200 image with max 100 gives bb = 2 and a result of 100x50. A 200x400 image gives bb
         ' = 0.5 and a result of 50x100.
-        bb = CDbl(PMbild.Width) / CDbl(PMbild.Height)
+        bb = PMbild.Width / PMbild.Height
         If bb > 1 Then
             ' The Double result is rounded when it is stored in the Integer.
             neu_height = neu_height / bb
