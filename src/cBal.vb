@@ -4,7 +4,7 @@ Public Class cBal
     Private Const GRAVITATION = 9.81
     Private Const KELVIN = 273.15
     Private Const GASKONSTANTE_UNIVERSELL = 8314.0
-    Private Const LUFTDRUCK_HG = 29.0    ' Hg
+    Private Const MOLMASSE_LUFT = 29.0    ' g/mol
     Private _entfernungen() As Double = New Double(0) {}
     Private _geschwindigkeiten() As Double = New Double(0) {}
     Private _zeiten() As Double = New Double(0) {}
@@ -46,7 +46,7 @@ Public Class cBal
     Public Function erm_bc(PMentfernung As Double, PMv0 As Double, PMvx As Double, PMluftdruck As Double, PMtemperatur As Double) As Double
         Const R As Double = 8.314
         ' Example: 1013.25 and 15 give 1013.25 * 29 / (8.314 * 288.15) / 10 ≈ 1.227.
-        Dim lDichte_Luft = PMluftdruck * LUFTDRUCK_HG / (R * (PMtemperatur + KELVIN)) / 10
+        Dim lDichte_Luft = PMluftdruck * MOLMASSE_LUFT / (R * (PMtemperatur + KELVIN)) / 10
         Dim lVergleich1 = True
         Dim lVergleich2 = True
         Dim lvgl_auswahl = True
