@@ -501,9 +501,9 @@ Partial Public Class FCALC1
 
             ' Only target settings 10 and 11 move the target, 10 down by 30 mm and 11 up by 20 mm.
             ' All others start 5 mm below the load data.
-            If Mykonfiguration.anschussscheibe = 10 Then
+            If Mykonfiguration.anschussscheibe = cDaten.anschussscheibe.anschussscheibeEcki100 Then
                 v_zeile = v_zeile + 30
-            ElseIf Mykonfiguration.anschussscheibe = 11 Then
+            ElseIf Mykonfiguration.anschussscheibe = cDaten.anschussscheibe.anschussscheibeEcki200 Then
                 v_zeile = v_zeile - 20
             End If
 

@@ -573,7 +573,7 @@ Partial Public Class FCALC1
             lseehoeheDrall.Text = .seehoehe
 
             ' Language 0 uses the first image. Every other language uses the _en image.
-            If Mykonfiguration.sprache = 0 Then
+            If Mykonfiguration.sprache = cDaten.sprachen.deutsch Then
                 pbspenden.Image = My.Resources.paypal
             Else
                 pbspenden.Image = My.Resources.paypal_en

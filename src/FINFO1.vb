@@ -16,7 +16,7 @@ Public Class FINFO1
         Me.Text = My.Application.Info.ProductName & " - Info"
         lcopyright.Text = copyright(False)
         ' Only language setting 0 keeps the paypal image; every other value shows paypal_en.
-        If Mytexte.sprache_config = 0 Then
+        If Mytexte.sprache_config = cDaten.sprachen.deutsch Then
             pbspenden.Image = My.Resources.paypal
         Else
             pbspenden.Image = My.Resources.paypal_en

@@ -26,15 +26,15 @@ Public Class FOPT1
         ' Targets are stored as the codes 0, 5, 10, 11 and 20, not as the numbers 1 to 5 shown on
         ' the labels. This mapping must match bok_Click. Any unknown code shows target 0.
         Select Case _konfiguration.anschussscheibe
-            Case 0
+            Case cDaten.anschussscheibe.anschussscheibeAlex
                 rbAnschussScheibe0.Checked = True
-            Case 5
+            Case cDaten.anschussscheibe.anschussscheibeAlexOptimRed
                 rbAnschussScheibe05.Checked = True
-            Case 10
+            Case cDaten.anschussscheibe.anschussscheibeEcki100
                 rbAnschussScheibe10.Checked = True
-            Case 11
+            Case cDaten.anschussscheibe.anschussscheibeEcki200
                 rbAnschussScheibe11.Checked = True
-            Case 20
+            Case cDaten.anschussscheibe.anschussscheibeLM
                 rbAnschussScheibe20.Checked = True
             Case Else
                 rbAnschussScheibe0.Checked = True
@@ -107,15 +107,15 @@ Public Class FOPT1
     Private Sub bok_Click(sender As Object, e As EventArgs) Handles bok.Click
 
         If rbAnschussScheibe0.Checked Then
-            _konfiguration.anschussscheibe = 0
+            _konfiguration.anschussscheibe = cDaten.anschussscheibe.anschussscheibeAlex
         ElseIf rbAnschussScheibe05.Checked Then
-            _konfiguration.anschussscheibe = 5
+            _konfiguration.anschussscheibe = cDaten.anschussscheibe.anschussscheibeAlexOptimRed
         ElseIf rbAnschussScheibe10.Checked Then
-            _konfiguration.anschussscheibe = 10
+            _konfiguration.anschussscheibe = cDaten.anschussscheibe.anschussscheibeEcki100
         ElseIf rbAnschussScheibe11.Checked Then
-            _konfiguration.anschussscheibe = 11
+            _konfiguration.anschussscheibe = cDaten.anschussscheibe.anschussscheibeEcki200
         ElseIf rbAnschussScheibe20.Checked Then
-            _konfiguration.anschussscheibe = 20
+            _konfiguration.anschussscheibe = cDaten.anschussscheibe.anschussscheibeLM
         End If
 
         mTexte.fill_mytexte(_konfiguration.sprache)
