@@ -808,7 +808,7 @@ Public Class FSCHUSS1
     End Function
     Private Function erm_klick(ByRef PMabweichung_mm As Double) As Double
         Dim klick As Double
-        If _streukreise.klickeinheit = 0 Then
+        If _streukreise.klickeinheit = cDaten.klickeinheit.cm_1 Then
             klick = 1
         ElseIf _streukreise.klickeinheit = cDaten.klickeinheit.moa Then
             klick = 2.908
@@ -823,7 +823,7 @@ Public Class FSCHUSS1
         ' klick is the click size in cm at 100 m, scaled by distance, and the final /10 turns mm
         ' into cm. Example for 1 MOA at 100 m: 29.08 mm / (1 * 2.908) / 10 = 1 click. With
         ' klickeinheit 0 the click size stays 1 cm.
-        Return ((((PMabweichung_mm) / ((_streukreise.entfernung / 100) * klick)) / 10))
+        Return PMabweichung_mm / ((_streukreise.entfernung / 100) * klick) / 10
     End Function
     Private Sub add_referenz(ByVal PMkey As String, ByVal PMvalue As String, ByVal PMvalueMOA As String)
         Dim row As New DataGridViewRow
@@ -840,19 +840,19 @@ Public Class FSCHUSS1
         row.Cells.Item("dgvWerte_valueMOA").Value = PMvalueMOA
     End Sub
     Private Function mm2moa(ByVal PMmm As Double) As Double
-        Dim radius, cricumference As Double
+        Dim radius, circumference As Double
         radius = _streukreise.entfernung
         ' This is the arc length of one minute of angle in metres at a radius of entfernung
         ' metres. At 100 m that is 2 * 100 * PI / 360 / 60 = 0.02909 m, so 29.09 mm gives 1.00
         ' MOA. entfernung must be in metres and must not be 0.
-        cricumference = 2 * radius * Math.PI / 360 / 60
+        circumference = 2 * radius * Math.PI / 360 / 60
 
-        Return (((((PMmm) / 1000) / cricumference)))
+        Return PMmm / 1000 / circumference
 
     End Function
     Private Function moa2mil(ByVal PMmoa As Double) As Double
         ' The MOA value is scaled by a fixed factor of 0.2963, so 10 MOA gives 2.963 MIL.
-        Return ((PMmoa * 0.2963))
+        Return PMmoa * 0.2963
     End Function
     Private Sub bcancel_Click(sender As Object, e As EventArgs) Handles bcancel.Click
         streukreise = _streukreiseOrig
