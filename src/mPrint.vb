@@ -9,7 +9,6 @@ Module mPrint
 
         Dim datenbank As New cDaten
         Dim fontTitel As Font
-        Dim fontWert As Font
         ' Column x positions are cumulative offsets. With PMleft 10 they are 10, 55, 85, 115, 148,
         ' 173 and 198 mm.
         Dim myleft As New List(Of Integer)
@@ -21,7 +20,6 @@ Module mPrint
         myleft.Add(myleft(4) + 25)
         myleft.Add(myleft(5) + 25)
 
-        fontWert = New Font("Arial", 7, FontStyle.Regular)
         fontTitel = New Font("Arial", 8, FontStyle.Regular)
 
         PMgraphics.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
@@ -83,7 +81,6 @@ Module mPrint
             Next
         End If
 
-        fontWert.Dispose()
         fontTitel.Dispose()
         print_ladungen = PMgraphics
 
