@@ -72,7 +72,6 @@ Partial Public Class FCALC1
     Private Sub pbDrallStabilitaet_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pbDrallStabilitaet.Paint
         Dim rec As Rectangle
         Dim lgb As LinearGradientBrush
-        Dim gw As Int32
         Dim abst As Int32
         Dim xset As Int32
         Dim yset As Int32

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Runtime.Serialization.Formatters.Binary
 Imports System.Xml.Serialization
 
 Public Class cSpeichern
@@ -57,8 +56,6 @@ Public Class cSpeichern
     Sub serialisieren_konfiguration(PMkonfiguration As List(Of cDaten.tKonfiguration), PMpfad As String)
 
         Dim wertXml As New XmlSerializer(GetType(List(Of cDaten.tKonfiguration)))
-        Dim wertBin As New BinaryFormatter
-        Dim tmpDaten As New List(Of cDaten.tKonfiguration)
 
         ' The old file is deleted first because OpenWrite would otherwise leave stale bytes after
         ' a shorter XML.
