@@ -61,7 +61,7 @@ Public Class FETIKETT1
         Dim top, lleft, cw As Integer
         Dim geschossTMP As String = ""
         Dim pulverTMP As String = ""
-        Dim f10I As New Font("Arial", 10, FontStyle.Bold)
+        Dim f10Bold As New Font("Arial", 10, FontStyle.Bold)
 
 
 
@@ -104,41 +104,41 @@ Public Class FETIKETT1
             End Using
 
             'Ladedatum
-            .DrawString(mTexte.Mytexte.datum, f10I, Brushes.Black, lleft, top)
+            .DrawString(mTexte.Mytexte.datum, f10Bold, Brushes.Black, lleft, top)
             ' The date caption is always printed; without the check box its row stays empty but
             ' still takes its 6 mm.
             If cdatum.Checked Then
-                .DrawString(FCALC1.dtLadungDatum.Text, f10I, Brushes.Black, cw, top)
+                .DrawString(FCALC1.dtLadungDatum.Text, f10Bold, Brushes.Black, cw, top)
             End If
             top = top + teiler
 
-            .DrawString(mTexte.Mytexte.waffe, f10I, Brushes.Black, lleft, top)
-            .DrawString(FCALC1.cladungWaffe.Text, f10I, Brushes.Black, cw, top)
+            .DrawString(mTexte.Mytexte.waffe, f10Bold, Brushes.Black, lleft, top)
+            .DrawString(FCALC1.cladungWaffe.Text, f10Bold, Brushes.Black, cw, top)
             top = top + teiler
 
-            .DrawString(mTexte.Mytexte.geschoss, f10I, Brushes.Black, lleft, top)
-            .DrawString(geschossTMP, f10I, Brushes.Black, cw, top)
+            .DrawString(mTexte.Mytexte.geschoss, f10Bold, Brushes.Black, lleft, top)
+            .DrawString(geschossTMP, f10Bold, Brushes.Black, cw, top)
             top = top + teiler
 
-            .DrawString(mTexte.Mytexte.pulver, f10I, Brushes.Black, lleft, top)
-            .DrawString(pulverTMP, f10I, Brushes.Black, cw, top)
+            .DrawString(mTexte.Mytexte.pulver, f10Bold, Brushes.Black, lleft, top)
+            .DrawString(pulverTMP, f10Bold, Brushes.Black, cw, top)
             top = top + teiler
 
-            .DrawString(mTexte.Mytexte.zuender, f10I, Brushes.Black, lleft, top)
-            .DrawString(FCALC1.txtLadungZuender.Text, f10I, Brushes.Black, cw, top)
+            .DrawString(mTexte.Mytexte.zuender, f10Bold, Brushes.Black, lleft, top)
+            .DrawString(FCALC1.txtLadungZuender.Text, f10Bold, Brushes.Black, cw, top)
             top = top + teiler
 
-            .DrawString(mTexte.Mytexte.huelsen, f10I, Brushes.Black, lleft, top)
-            .DrawString(FCALC1.txtLadungHuelse.Text, f10I, Brushes.Black, cw, top)
+            .DrawString(mTexte.Mytexte.huelsen, f10Bold, Brushes.Black, lleft, top)
+            .DrawString(FCALC1.txtLadungHuelse.Text, f10Bold, Brushes.Black, cw, top)
             top = top + teiler
 
             ' Caption and length share one string at the caption column, not the value column.
-            .DrawString(mTexte.Mytexte.patronenlaenge_l6 + "     " + FCALC1.txtLadungPatronenlaenge_mm.Text + " " + mTexte.Mytexte.mm, f10I, Brushes.Black, lleft, top)
+            .DrawString(mTexte.Mytexte.patronenlaenge_l6 + "     " + FCALC1.txtLadungPatronenlaenge_mm.Text + " " + mTexte.Mytexte.mm, f10Bold, Brushes.Black, lleft, top)
             top = top + teiler
 
 
         End With
-        f10I.Dispose()
+        f10Bold.Dispose()
 
     End Sub
 
